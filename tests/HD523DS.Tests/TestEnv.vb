@@ -15,6 +15,14 @@ Public Module TestEnv
         Return ini
     End Function
 
+    ' A control that the form keeps in a private WithEvents field (a property in VB).
+    Public Function Privato(ByVal obj As Object, ByVal name As String) As Object
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim p = obj.GetType().GetProperty(name, flags)
+        If p IsNot Nothing Then Return p.GetValue(obj)
+        Return obj.GetType().GetField(name, flags).GetValue(obj)
+    End Function
+
 End Module
 
 <CollectionDefinition("Globals", DisableParallelization:=True)>
