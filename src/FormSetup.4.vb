@@ -491,39 +491,39 @@ Partial Public Class FormSetup
                 Panel20.Visible = False
         End Select
     End Sub
-    Private Sub button_2_Click(sender As Object, e As EventArgs)
+    Private Sub button_2_Click(sender As Object, e As EventArgs) Handles Button_Exit.Click
         Me.Close()
     End Sub
 
-    Private Sub Panel2_Click(sender As Object, e As EventArgs)
+    Private Sub Panel2_Click(sender As Object, e As EventArgs) Handles Panel2.Click, Label1.Click
         Seleziona(1)
     End Sub
 
-    Private Sub Panel6_Click(sender As Object, e As EventArgs)
+    Private Sub Panel6_Click(sender As Object, e As EventArgs) Handles Panel6.Click, Label6.Click
         Seleziona(3)
     End Sub
 
-    Private Sub Panel7_Click(sender As Object, e As EventArgs)
+    Private Sub Panel7_Click(sender As Object, e As EventArgs) Handles Panel7.Click, Label7.Click
         Seleziona(4)
     End Sub
 
-    Private Sub Panel8_Click(sender As Object, e As EventArgs)
+    Private Sub Panel8_Click(sender As Object, e As EventArgs) Handles Panel8.Click, Label8.Click
         Seleziona(5)
     End Sub
 
-    Private Sub Panel12_Click(sender As Object, e As EventArgs)
+    Private Sub Panel12_Click(sender As Object, e As EventArgs) Handles Panel12.Click, Label24.Click
         Seleziona(6)
     End Sub
 
-    Private Sub Panel14_Click(sender As Object, e As EventArgs)
+    Private Sub Panel14_Click(sender As Object, e As EventArgs) Handles Panel14.Click, Label37.Click
         Seleziona(7)
     End Sub
 
-    Private Sub Panel16_Click(sender As Object, e As EventArgs)
+    Private Sub Panel16_Click(sender As Object, e As EventArgs) Handles Panel16.Click, Label47.Click
         Seleziona(8)
     End Sub
 
-    Private Sub Panel17_Click(sender As Object, e As EventArgs)
+    Private Sub Panel17_Click(sender As Object, e As EventArgs) Handles Panel17.Click, PictureBox9.Click, Label49.Click
         Seleziona(9)
     End Sub
 

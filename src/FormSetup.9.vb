@@ -95,7 +95,7 @@ Partial Public Class FormSetup
         End If
     End Sub
 
-    Private Sub Button_1_Click(sender As Object, e As EventArgs)
+    Private Sub Button_1_Click(sender As Object, e As EventArgs) Handles Button_Apply.Click
 
         ' Apply is turned off before sending and stays off until a change handler enables it
         ' again.
@@ -281,7 +281,7 @@ Partial Public Class FormSetup
         fg_modifyvalue = True
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton31.CheckedChanged, RadioButton30.CheckedChanged, RadioButton29.CheckedChanged, RadioButton28.CheckedChanged, RadioButton27.CheckedChanged, RadioButton26.CheckedChanged, RadioButton25.CheckedChanged, RadioButton4.CheckedChanged, RadioButton9.CheckedChanged, RadioButton8.CheckedChanged, RadioButton3.CheckedChanged, RadioButton37.CheckedChanged, RadioButton36.CheckedChanged, RadioButton35.CheckedChanged, RadioButton34.CheckedChanged, RadioButton2.CheckedChanged, RadioButton5.CheckedChanged, RadioButton12.CheckedChanged, RadioButton11.CheckedChanged, RadioButton10.CheckedChanged
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton31.CheckedChanged, RadioButton30.CheckedChanged, RadioButton29.CheckedChanged, RadioButton28.CheckedChanged, RadioButton27.CheckedChanged, RadioButton26.CheckedChanged, RadioButton25.CheckedChanged, RadioButton4.CheckedChanged, RadioButton9.CheckedChanged, RadioButton8.CheckedChanged, RadioButton3.CheckedChanged, RadioButton37.CheckedChanged, RadioButton36.CheckedChanged, RadioButton35.CheckedChanged, RadioButton34.CheckedChanged, RadioButton2.CheckedChanged, RadioButton5.CheckedChanged, RadioButton12.CheckedChanged, RadioButton11.CheckedChanged, RadioButton10.CheckedChanged, RadioButton6.CheckedChanged, RadioButton1.CheckedChanged
         If fg_load Then Return
         PicCAF1.Visible = True
         Button_Apply.Enabled = True
@@ -296,7 +296,7 @@ Partial Public Class FormSetup
     End Sub
 
 
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         If fg_load Then Return
         PicCGUV.Visible = True
         Button_Apply.Enabled = True
@@ -308,7 +308,7 @@ Partial Public Class FormSetup
         SetSogliaVento()
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
         If fg_load Then Return
         PicCGUT.Visible = True
         Button_Apply.Enabled = True
@@ -318,7 +318,7 @@ Partial Public Class FormSetup
         umT_tmp = strUmTemperature(ComboBox3.SelectedIndex)
     End Sub
 
-    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox4.SelectedIndexChanged
         If fg_load Then Return
         PicCGUP.Visible = True
         Button_Apply.Enabled = True
