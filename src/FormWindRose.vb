@@ -1,0 +1,3 @@
+Public Class FormWindRose
+
+End Class
