@@ -70,6 +70,117 @@ Public Class FormDisegnaGrafico
         AddHandler Load, AddressOf FormDisegnaGrafico_Load
     End Sub
 
+    ''' <summary>
+    ''' Reads the colours and the variable list that CreaGrafico wrote beside pathXML, builds one row
+    ''' of controls per variable in Panel1, then draws the graph.
+    ''' </summary>
+    Private Sub FormDisegnaGrafico_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim campi() As String
+        Dim i As Integer
+
+        ' ColorList.txt holds the curve colours, ColorGraph.txt the background and grid colours,
+        ' both as comma-separated ARGB integers.
+        campi = File.ReadAllText(DirectoryIni & "ColorList.txt", System.Text.Encoding.ASCII).Trim.Split(New Char() {CChar(",")})
+        ReDim colorTab(campi.Length - 1)
+        For i = 0 To campi.Length - 1
+            colorTab(i) = Color.FromArgb(Convert.ToInt32(campi(i).Trim))
+        Next
+        campi = File.ReadAllText(DirectoryIni & "ColorGraph.txt", System.Text.Encoding.ASCII).Trim.Split(New Char() {CChar(",")})
+        ReDim colorGraph(campi.Length - 1)
+        For i = 0 To campi.Length - 1
+            colorGraph(i) = Color.FromArgb(Convert.ToInt32(campi(i).Trim))
+        Next
+
+        ' One line "column=title" per variable, in the order of the record columns.
+        Dim fi As FileInfo = New FileInfo(pathXML)
+        leggiPathTxT = pathXML.Replace(fi.Extension, ".txt")
+        Dim righe As New List(Of String)
+        For Each riga As String In File.ReadAllText(leggiPathTxT, System.Text.Encoding.UTF8).Split(New Char() {CChar(vbLf)})
+            If riga.Trim <> "" Then righe.Add(riga.Trim)
+        Next
+        leggiRowsPathTxT = righe.ToArray
+        nGraph = leggiRowsPathTxT.Length
+
+        ReDim colorName(nGraph - 1)
+        ReDim chk(nGraph - 1)
+        ReDim btn(nGraph - 1)
+        ReDim cmb(nGraph - 1)
+        ReDim lbl(nGraph - 1)
+        ReDim rdb(nGraph - 1)
+        ReDim max_var(nGraph - 1)
+        ReDim min_var(nGraph - 1)
+        ReDim fg_var(nGraph - 1)
+        ReDim elencoGrafici(nGraph - 1)
+
+        ' Column captions: variable (check box and colour button), axis to scale, error rows.
+        Label4.Text = StringaTesto(1552)
+        Label2.Text = StringaTesto(1553)
+        Label1.Text = StringaTesto(902)
+
+        For i = 0 To nGraph - 1
+            Dim y As Integer = 24 + (i * 24)
+            If i < colorTab.Length Then
+                colorName(i) = colorTab(i)
+            Else
+                colorName(i) = ListColor(i Mod ListColor.Length)
+            End If
+
+            chk(i) = New CheckBox
+            chk(i).SetBounds(9, y, 175, 20)
+            chk(i).Text = strNameG(i).Trim & " " & strVarG(i).Trim & " [" & strUnitG(i).Trim & "]"
+            chk(i).Checked = fg_graph(i)
+            elencoGrafici(i) = fg_graph(i)
+            fg_var(i) = fg_graph(i)
+
+            btn(i) = New Button
+            btn(i).SetBounds(186, y, 24, 20)
+            btn(i).Name = "btn" & i.ToString
+            btn(i).BackColor = colorName(i)
+
+            rdb(i) = New RadioButton
+            rdb(i).SetBounds(255, y, 20, 20)
+            rdb(i).Name = i.ToString
+
+            cmb(i) = New ComboBox
+            cmb(i).SetBounds(299, y, 180, 21)
+            cmb(i).DropDownStyle = ComboBoxStyle.DropDownList
+            cmb(i).Enabled = False
+
+            lbl(i) = New System.Windows.Forms.Label
+            lbl(i).SetBounds(485, y + 3, 35, 15)
+            lbl(i).Text = "0"
+
+            Panel1.Controls.Add(chk(i))
+            Panel1.Controls.Add(btn(i))
+            Panel1.Controls.Add(rdb(i))
+            Panel1.Controls.Add(cmb(i))
+            Panel1.Controls.Add(lbl(i))
+
+            AddHandler chk(i).CheckedChanged, AddressOf Chk_CheckedChanged
+            AddHandler btn(i).Click, AddressOf Btn_Click
+            AddHandler cmb(i).SelectedIndexChanged, AddressOf Cmb_SelectedIndexChanged
+            AddHandler rdb(i).CheckedChanged, AddressOf Rdb_CheckedChanged
+        Next
+
+        Me.Text = "HD52.3D-S - " & New FileInfo(pathGRAPH).Name
+        ' The record times are the PC's local time.
+        Dim fuso As TimeSpan = TimeZone.CurrentTimeZone.GetUtcOffset(DateTime.Now)
+        If fuso < TimeSpan.Zero Then
+            Time_Zone = "UTC-" & fuso.Duration.ToString("hh\:mm")
+        Else
+            Time_Zone = "UTC+" & fuso.ToString("hh\:mm")
+        End If
+
+        ' The designer leaves 0..100; DisegnaGrafici and the scale buttons put the axis limits in
+        ' these controls, so they need room for any measure.
+        NumericUpDownMIN.Minimum = -1000000
+        NumericUpDownMIN.Maximum = 1000000
+        NumericUpDownMAX.Minimum = -1000000
+        NumericUpDownMAX.Maximum = 1000000
+
+        DisegnaGrafici()
+    End Sub
+
     Private Sub Rdb_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If fg_ini Then Exit Sub
 
