@@ -342,7 +342,7 @@ Partial Public Class MDIParent1
         ' View.txt is written on closing as "True" or "False" plus a line break. The break is
         ' stripped so CBool can parse the value. A missing file or other text throws here.
         letto2 = File.ReadAllText(DirectoryIni & "View.txt", System.Text.Encoding.ASCII)
-        letto2 = letto2.Replace(vbCrLf, "")
+        letto2 = letto2.Replace(Environment.NewLine, "")
         DettagliToolStripMenuItem.Checked = CBool(letto2)
         IconeToolStripMenuItem.Checked = Not DettagliToolStripMenuItem.Checked
 

@@ -378,6 +378,8 @@ Partial Public Class MDIParent1
                         FileNomeReportVisualizza = SelectedShItem.Path
                         FormVisualizzaReport.Text = StringaTesto(272)
                         FormVisualizzaReport.ShowDialog()
+                        Cursor = Cursors.Default
+                        Return
 
                     Case ".d32", ".D32"
                         '' qui faccio per il grafico 
@@ -426,8 +428,6 @@ Partial Public Class MDIParent1
 
                 End Select
 
-                ' Only the .rpt branch reaches this point. The .d32 branch and the default branch
-                ' both return before it, so this message follows every report view.
                 MessageBox.Show(StringaTesto(1036), StringaTesto(902), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Cursor = Cursors.Default
 

@@ -283,6 +283,17 @@ Partial Public Class MDIParent1
 
     'timer 100ms lettura stato della connessione
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' Mono never raises DataReceived: there the tick hands what the port has received to SetText,
+        ' marking the line busy as the event's path does.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Try
+                If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then
+                    fg_serial_busy = True
+                    SetText(SerialPort1.ReadExisting())
+                End If
+            Catch ex As Exception
+            End Try
+        End If
 
         ' On a disconnect request no command is sent on that tick. The state machine below then
         ' runs with the new state, so the screen resets on the same tick.

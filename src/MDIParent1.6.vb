@@ -88,7 +88,8 @@ Partial Public Class MDIParent1
             Try
                 ' Stale input is dropped so the next reply belongs to this command.
                 SerialPort1.DiscardInBuffer()
-                SerialPort1.ReadExisting()
+                ' Under Mono a read of an empty port waits for ReadTimeout, so only what is there is read.
+                If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
                 ' The command is sent but not removed from the queue here.
                 DatoSpedito = ListBox_SerCmd.Items(0).ToString
                 SetDatoSpedito()

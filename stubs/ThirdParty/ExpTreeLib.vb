@@ -210,15 +210,34 @@ Namespace ExpTreeLib
         ' The node last reported, so that Mono re-selecting it when the handle is made reports nothing.
         Private ultimoNotificato As TreeNode
 
+        ' The root selected by RootItem, reported once the control's window exists and the caller's
+        ' code has run (posted to the message loop).
+        Private radiceDaNotificare As TreeNode
+
         Public Sub New()
             albero.Dock = DockStyle.Fill
             albero.HideSelection = False
             albero.ImageList = SystemImageListManager.SmallImageList
             Controls.Add(albero)
             RootItem = CShItem.GetCShItem(CShItem.StrMyComputer)
+            ' The starting root is not reported: nobody listens yet.
+            radiceDaNotificare = Nothing
+            ultimoNotificato = albero.SelectedNode
         End Sub
 
-        ''' <summary>Setting it rebuilds the tree and selects the root.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If radiceDaNotificare IsNot Nothing Then BeginInvoke(New Action(AddressOf NotificaRadice))
+        End Sub
+
+        Private Sub NotificaRadice()
+            Dim n As TreeNode = radiceDaNotificare
+            radiceDaNotificare = Nothing
+            If n IsNot Nothing AndAlso n Is albero.SelectedNode Then Notifica(n)
+        End Sub
+
+        ''' <summary>Setting it rebuilds the tree and selects the root; the selection is reported
+        ''' through the message loop.</summary>
         Public Property RootItem As CShItem
             Get
                 Return _rootItem
@@ -232,7 +251,12 @@ Namespace ExpTreeLib
                 CaricaFigli(radice)
                 radice.Expand()
                 albero.EndUpdate()
-                Seleziona(radice)
+                selezioneInCorso = True
+                albero.SelectedNode = radice
+                selezioneInCorso = False
+                ultimoNotificato = radice
+                radiceDaNotificare = radice
+                If IsHandleCreated Then BeginInvoke(New Action(AddressOf NotificaRadice))
             End Set
         End Property
 

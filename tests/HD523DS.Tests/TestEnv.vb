@@ -15,6 +15,11 @@ Public Module TestEnv
         Return ini
     End Function
 
+    ' The checkout's root folder (the tests run from tests/HD523DS.Tests/bin/<config>/net48/).
+    Public Function Radice() As String
+        Return Path.GetFullPath(Path.Combine(Startup.GetAppDir(), "..", "..", "..", "..", ".."))
+    End Function
+
     ' A control that the form keeps in a private WithEvents field (a property in VB).
     Public Function Privato(ByVal obj As Object, ByVal name As String) As Object
         Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
