@@ -30,7 +30,7 @@ Partial Public Class FormSetup
 
         If Variabili.InfoStrumento.InstrModel.StartsWith("HD51") Then
             ' HD51 replies must have exactly 35 fields. Other models accept 29 or 31 fields, and
-            ' 28 fields are also passed to loadValue_Old. Any other count returns False before any
+            ' 28 fields are loaded by loadValue_Old alone. Any other count returns False before any
             ' control is touched.
             If campiRx.Length <> 35 Then Return False
         Else
@@ -38,7 +38,9 @@ Partial Public Class FormSetup
                 If campiRx.Length <> 28 Then
                     If campiRx.Length <> 31 Then Return False
                 Else
-                    Call loadValue_Old(campiRx) '13.07.022 SUPPORTO VECCHI STRUMENTI
+                    LoadValue = loadValue_Old(campiRx) '13.07.022 SUPPORTO VECCHI STRUMENTI
+                    fg_load = False
+                    Return LoadValue
                 End If
             End If
         End If

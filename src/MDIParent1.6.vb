@@ -633,7 +633,7 @@ Partial Public Class MDIParent1
                 wnddir = (180.0 / pi) * Math.Atan(aatn)
             ElseIf ((estres < 0.0) And (nstres < 0.0)) Then
                 wnddir = 180.0 + (180.0 / pi) * Math.Atan(aatn)
-            ElseIf ((estres > 0.0) And (nstres < 0.0)) Then
+            ElseIf ((estres > 0.0) And (nstres <= 0.0)) Then
                 wnddir = (180.0 / pi) * Math.Atan(aatn)
             Else
                 wnddir = -180.0 + (180.0 / pi) * Math.Atan(aatn)
@@ -717,7 +717,7 @@ Partial Public Class MDIParent1
                 wnddir = (180.0 / pi) * Math.Atan(aatn)
             ElseIf ((estres < 0.0) And (nstres < 0.0)) Then
                 wnddir = 180.0 + (180.0 / pi) * Math.Atan(aatn)
-            ElseIf ((estres > 0.0) And (nstres < 0.0)) Then
+            ElseIf ((estres > 0.0) And (nstres <= 0.0)) Then
                 wnddir = (180.0 / pi) * Math.Atan(aatn)
             Else
                 wnddir = -180.0 + (180.0 / pi) * Math.Atan(aatn)
