@@ -364,7 +364,8 @@ Partial Class FormDisegnaGrafico
         Me.dataGridView1.RowHeadersVisible = False
         Me.dataGridView1.RowHeadersWidth = 15
         Me.dataGridView1.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.dataGridView1.RowTemplate.Height = 15
+        ' Mono draws no text in a cell of a row lower than 18 pixels.
+        Me.dataGridView1.RowTemplate.Height = 18
         Me.dataGridView1.RowTemplate.ReadOnly = True
         Me.dataGridView1.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dataGridView1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
