@@ -228,7 +228,6 @@ Partial Class FormMonitor
         Me.zg1.ScrollMinY2 = 0R
         Me.zg1.Size = New System.Drawing.Size(875, 217)
         Me.zg1.TabIndex = 80
-        Me.zg1.Visible = False
         '
         'FormMonitor
         '

@@ -516,9 +516,6 @@ Public Class FormSetupMonitor
             Exit Sub
         End If
 
-        ' Blocks further clicks while monitoring is being started.
-        Me.Enabled = False
-
         fg_monitor = True
         MDIParent1.toolStripButton12.Enabled = False
         MDIParent1.ConnectToolStripMenuItem.Enabled = False
@@ -526,6 +523,9 @@ Public Class FormSetupMonitor
         ' Saving first disables Apply, so the FormClosing prompt is not shown by the Close below.
         SalvaParametri()
         Me.Close()
+        ' Blocks further clicks while monitoring is being started. Only after Close, which Mono
+        ' ignores on a disabled form.
+        Me.Enabled = False
 
         FormStartStopMonitor.ShowDialog()
     End Sub

@@ -749,17 +749,11 @@ Public Class FormStartStopMonitor
                 pres = "False"
                 CaricaValori(4, strAtmPressure, pres, umP)
                 CaricaValori(5, strPyranometer, pres, um_Pyranometer)
-                Call AggiungiIntestazione_R1(0)
-                Call AggiungiIntestazione_R1(1)
                 Call AggiungiIntestazione_R1(2)
                 Call AggiungiIntestazione_R1(3)
                 Call AggiungiIntestazione_R1(6)
                 Call AggiungiIntestazione_R1(7)
                 Call AggiungiIntestazione_R1(8)
-                Call AggiungiIntestazione_R1_MinMax(0)
-                Intestazione = Intestazione & ","
-                Call AggiungiIntestazione_R1_MinMax(1)
-                Intestazione = Intestazione & ","
                 Call AggiungiIntestazione_R1_MinMax(2)
                 Intestazione = Intestazione & ","
                 Call AggiungiIntestazione_R1_MinMax(3)
@@ -770,7 +764,7 @@ Public Class FormStartStopMonitor
                 Intestazione = Intestazione & ","
                 Call AggiungiIntestazione_R1_MinMax(8)
                 Intestazione = Intestazione & Environment.NewLine & "Err Code,Date,"
-                Call AggiungiIntestazione_R2(True, True, True, True, False, False, True, True, True)
+                Call AggiungiIntestazione_R2(False, False, True, True, False, False, True, True, True)
 
 
             Case 27
@@ -783,18 +777,12 @@ Public Class FormStartStopMonitor
                 CaricaValori(4, strAtmPressure, pres, umP)
                 pres = "False"
                 CaricaValori(5, strPyranometer, pres, um_Pyranometer)
-                Call AggiungiIntestazione_R1(0)
-                Call AggiungiIntestazione_R1(1)
                 Call AggiungiIntestazione_R1(2)
                 Call AggiungiIntestazione_R1(3)
                 Call AggiungiIntestazione_R1(4)
                 Call AggiungiIntestazione_R1(6)
                 Call AggiungiIntestazione_R1(7)
                 Call AggiungiIntestazione_R1(8)
-                Call AggiungiIntestazione_R1_MinMax(0)
-                Intestazione = Intestazione & ","
-                Call AggiungiIntestazione_R1_MinMax(1)
-                Intestazione = Intestazione & ","
                 Call AggiungiIntestazione_R1_MinMax(2)
                 Intestazione = Intestazione & ","
                 Call AggiungiIntestazione_R1_MinMax(3)
@@ -807,7 +795,7 @@ Public Class FormStartStopMonitor
                 Intestazione = Intestazione & ","
                 Call AggiungiIntestazione_R1_MinMax(8)
                 Intestazione = Intestazione & Environment.NewLine & "Err Code,Date,"
-                Call AggiungiIntestazione_R2(True, True, True, True, True, False, True, True, True)
+                Call AggiungiIntestazione_R2(False, False, True, True, True, False, True, True, True)
 
             Case 28
                 pres = "True"
@@ -1315,7 +1303,7 @@ Public Class FormStartStopMonitor
 
         dataNewRecord = formattaStringToDataOra(newDataMonitor)
         dataDiffRecord = dataNewRecord - dataLastRecord
-        Dim recordLetturaStringa(24) As String
+        Dim recordLetturaStringa(26) As String
         Dim numero As String
         For i As Integer = 0 To 8
             If varErrore(i) = "" Then
@@ -1385,23 +1373,20 @@ Public Class FormStartStopMonitor
 
 
                 recordLetturaStringa(i) = a
-                ' The minimum of measure i goes to slot 7+2i and the maximum to 8+2i. For example,
-                ' i = 3 uses slots 13 and 14. salvaRecord reads the same slot numbers, so change
-                ' both together.
-                recordLetturaStringa(7 + (i * 2)) = b
-                recordLetturaStringa(8 + (i * 2)) = c
+                recordLetturaStringa(9 + (i * 2)) = b
+                recordLetturaStringa(10 + (i * 2)) = c
                 ' The file always uses '.' as the decimal mark. A comma decimal would split one
                 ' value into two columns of this comma-separated line.
                 If SeparatoreDecimale <> "." Then
                     recordLetturaStringa(i) = recordLetturaStringa(i).Replace(SeparatoreDecimale, ".")
-                    recordLetturaStringa(7 + (i * 2)) = recordLetturaStringa(7 + (i * 2)).Replace(SeparatoreDecimale, ".")
-                    recordLetturaStringa(8 + (i * 2)) = recordLetturaStringa(8 + (i * 2)).Replace(SeparatoreDecimale, ".")
+                    recordLetturaStringa(9 + (i * 2)) = recordLetturaStringa(9 + (i * 2)).Replace(SeparatoreDecimale, ".")
+                    recordLetturaStringa(10 + (i * 2)) = recordLetturaStringa(10 + (i * 2)).Replace(SeparatoreDecimale, ".")
                 End If
 
             Else
                 recordLetturaStringa(i) = varErrore(i)
-                recordLetturaStringa(7 + (i * 2)) = varErrore(i)
-                recordLetturaStringa(8 + (i * 2)) = varErrore(i)
+                recordLetturaStringa(9 + (i * 2)) = varErrore(i)
+                recordLetturaStringa(10 + (i * 2)) = varErrore(i)
             End If
         Next
         ' "00" fills the Err Code column and newDataMonitor fills the Date column of the header's
@@ -1539,57 +1524,57 @@ Public Class FormStartStopMonitor
         If m8 = True Then str.Append(strRecMonitor(8) & ",")
 
         If m0 = True Then
-            str.Append(strRecMonitor(7) & ",")
-            str.Append(strRecMonitor(8))
+            str.Append(strRecMonitor(9) & ",")
+            str.Append(strRecMonitor(10))
 
         End If
 
         If m1 = True Then
             str.Append(",")
-            str.Append(strRecMonitor(9) & ",")
-            str.Append(strRecMonitor(10))
-        End If
-
-        If m2 = True Then
-            str.Append(",")
             str.Append(strRecMonitor(11) & ",")
             str.Append(strRecMonitor(12))
         End If
 
-        If m3 = True Then
+        If m2 = True Then
             str.Append(",")
             str.Append(strRecMonitor(13) & ",")
             str.Append(strRecMonitor(14))
         End If
 
-        If m4 = True Then
+        If m3 = True Then
             str.Append(",")
             str.Append(strRecMonitor(15) & ",")
             str.Append(strRecMonitor(16))
         End If
 
-        If m5 = True Then
+        If m4 = True Then
             str.Append(",")
             str.Append(strRecMonitor(17) & ",")
             str.Append(strRecMonitor(18))
         End If
 
-        If m6 = True Then
+        If m5 = True Then
             str.Append(",")
             str.Append(strRecMonitor(19) & ",")
             str.Append(strRecMonitor(20))
         End If
 
-        If m7 = True Then
+        If m6 = True Then
             str.Append(",")
             str.Append(strRecMonitor(21) & ",")
             str.Append(strRecMonitor(22))
+        End If
+
+        If m7 = True Then
+            str.Append(",")
+            str.Append(strRecMonitor(23) & ",")
+            str.Append(strRecMonitor(24))
 
         End If
         If m8 = True Then
             str.Append(",")
-            str.Append(strRecMonitor(23) & ",")
-            str.Append(strRecMonitor(24))
+            str.Append(strRecMonitor(25) & ",")
+            str.Append(strRecMonitor(26))
         End If
 
         salvaRecord = str.ToString
