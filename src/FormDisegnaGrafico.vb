@@ -428,7 +428,8 @@ Public Class FormDisegnaGrafico
             numLines = txt1.Split(CChar(vbCr))
             ''-------------------------------------------------------------
 
-            dsTabella.Clear()
+            ' Reset drops the columns of the file opened before too, which may have other channels.
+            dsTabella.Reset()
             dsTabella.ReadXml(pathTabellaXML, XmlReadMode.ReadSchema)
 
             dataGridView1.ReadOnly = True

@@ -140,7 +140,9 @@ Partial Public Class MDIParent1
 
         End Try
 
-        Application.Exit()
+        ' Under Mono, Application.Exit raises FormClosing again (reason ApplicationExitCall) with no
+        ' guard against re-entry, so it is called only from a close that it did not start.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
 
     End Sub
 

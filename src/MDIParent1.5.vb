@@ -177,7 +177,7 @@ Partial Public Class MDIParent1
             FormStartStopMonitor.Close()
         End If
         ' The following lines undo the zoom layout: collapsed panels, hidden strips and a fixed
-        ' border.
+        ' border. This runs on every tick, so the toolbar and status bar follow the View menu.
         fg_zoom_in = False 'true zoom in non attivato
         If SplitContainer2.Panel1Collapsed = True Then
             SplitContainer2.Panel1Collapsed = False
@@ -188,8 +188,8 @@ Partial Public Class MDIParent1
 
         Button2.Image = My.Resources.zoom_in
 
-        ToolStrip1.Visible = True
-        StatusStrip.Visible = True
+        ToolStrip1.Visible = ToolBarToolStripMenuItem.Checked
+        StatusStrip.Visible = StatusBarToolStripMenuItem.Checked
         MenuStrip.Visible = True
 
         If Me.FormBorderStyle <> Windows.Forms.FormBorderStyle.Sizable Then

@@ -79,7 +79,8 @@ class Instrument:
         heading = (t * 7.0) % 360.0
         fields = ["%.2f" % ws, "%.1f" % wd, "%.1f" % temp, "%.1f" % rh, "%.1f" % p, "%.0f" % rad,
                   "%.1f" % roll, "%.1f" % pitch, "%.2f" % ws, "%.1f" % dp, "%.1f" % heading, "0"]
-        if self.hd51 or self.rain:
+        # The program takes 14 fields from an HD51 (or a model whose name has a "T"), 12 otherwise.
+        if self.hd51:
             rate = 2.0 + 2.0 * math.sin(t / 9.0)
             self.rain_total += rate / 3600.0
             fields += ["%.3f" % self.rain_total, "%.1f" % rate]

@@ -52,23 +52,24 @@ Public Class ProgramTests
     <Fact>
     Public Sub Program_StartsToTheMainWindow_WithoutUpdateServer()
         Dim exe = Path.Combine(TestEnv.Radice(), "src", "bin", "Debug", "net48", "HD52.3D-S.exe")
+        Dim prima = Finestre()
         Dim psi As New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False}
         psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:9/"
         Dim p = Process.Start(psi)
         Try
-            Assert.True(FinestraPrincipaleVisibile(60), "main window")
+            Assert.True(FinestraPrincipaleVisibile(prima, 60), "main window")
             Assert.False(p.HasExited)
         Finally
             If Not p.HasExited Then p.Kill()
         End Try
     End Sub
 
-    ' A visible X window titled like the main window and as wide as the maximised window (the
-    ' start-up form has the same title but is small).
-    Private Shared Function FinestraPrincipaleVisibile(ByVal secondi As Integer) As Boolean
+    ' A new visible X window titled like the main window and as wide as the maximised window (the
+    ' start-up form has the same title but is small; windows seen before the start are not counted).
+    Private Shared Function FinestraPrincipaleVisibile(ByVal prima() As String, ByVal secondi As Integer) As Boolean
         Dim fine = Now.AddSeconds(secondi)
         Do
-            For Each id In Esegui("xdotool", "search --onlyvisible --name ""^HD52.3D-S$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            For Each id In Finestre().Except(prima)
                 Dim geo = Esegui("xdotool", "getwindowgeometry " & id)
                 Dim m = Text.RegularExpressions.Regex.Match(geo, "Geometry: (\d+)x")
                 If m.Success AndAlso CInt(m.Groups(1).Value) >= 1000 Then Return True
@@ -76,6 +77,10 @@ Public Class ProgramTests
             Threading.Thread.Sleep(500)
         Loop While Now < fine
         Return False
+    End Function
+
+    Private Shared Function Finestre() As String()
+        Return Esegui("xdotool", "search --onlyvisible --name ""^HD52.3D-S$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
     Private Shared Function Esegui(ByVal programma As String, ByVal argomenti As String) As String
