@@ -12,6 +12,7 @@ Public Module Gui
     ' Runs the action on the GUI thread and waits for it; its exception is raised here.
     Public Sub Esegui(ByVal azione As Action)
         If filo Is Nothing Then
+            AttendiDisplay()
             filo = New Thread(Sub()
                                   For Each a In coda.GetConsumingEnumerable()
                                       a()
@@ -35,6 +36,19 @@ Public Module Gui
             fatto.Wait()
         End Using
         If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
+    End Sub
+
+    ' Windows Forms fails for good in a process that finds no X server, so the first use waits
+    ' until the display answers (a new Xvfb may need a moment).
+    Private Sub AttendiDisplay()
+        For i = 1 To 100
+            Using p = Process.Start(New ProcessStartInfo("xdotool", "getdisplaygeometry") With {
+                                    .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                p.WaitForExit()
+                If p.ExitCode = 0 Then Return
+            End Using
+            Thread.Sleep(200)
+        Next
     End Sub
 
     ' On the GUI thread: pumps the message queue until the condition holds or the time runs out.
