@@ -70,26 +70,27 @@ Public Class FormDisegnaGrafico
         AddHandler Load, AddressOf FormDisegnaGrafico_Load
     End Sub
 
+    ''' <summary>A colour file of DirectoryIni: comma-separated ARGB integers, as SaveColorTable and
+    ''' SaveColorGraph write them.</summary>
+    Private Function LeggiColori(ByVal nomeFile As String) As Color()
+        Dim campi() As String = File.ReadAllText(DirectoryIni & nomeFile, System.Text.Encoding.ASCII).Trim.Split(New Char() {CChar(",")})
+        Dim colori(campi.Length - 1) As Color
+        For i As Integer = 0 To campi.Length - 1
+            colori(i) = Color.FromArgb(Convert.ToInt32(campi(i).Trim))
+        Next
+        Return colori
+    End Function
+
     ''' <summary>
     ''' Reads the colours and the variable list that CreaGrafico wrote beside pathXML, builds one row
     ''' of controls per variable in Panel1, then draws the graph.
     ''' </summary>
     Private Sub FormDisegnaGrafico_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim campi() As String
         Dim i As Integer
 
-        ' ColorList.txt holds the curve colours, ColorGraph.txt the background and grid colours,
-        ' both as comma-separated ARGB integers.
-        campi = File.ReadAllText(DirectoryIni & "ColorList.txt", System.Text.Encoding.ASCII).Trim.Split(New Char() {CChar(",")})
-        ReDim colorTab(campi.Length - 1)
-        For i = 0 To campi.Length - 1
-            colorTab(i) = Color.FromArgb(Convert.ToInt32(campi(i).Trim))
-        Next
-        campi = File.ReadAllText(DirectoryIni & "ColorGraph.txt", System.Text.Encoding.ASCII).Trim.Split(New Char() {CChar(",")})
-        ReDim colorGraph(campi.Length - 1)
-        For i = 0 To campi.Length - 1
-            colorGraph(i) = Color.FromArgb(Convert.ToInt32(campi(i).Trim))
-        Next
+        ' ColorList.txt holds the curve colours, ColorGraph.txt the background and grid colours.
+        colorTab = LeggiColori("ColorList.txt")
+        colorGraph = LeggiColori("ColorGraph.txt")
 
         ' One line "column=title" per variable, in the order of the record columns.
         Dim fi As FileInfo = New FileInfo(pathXML)

@@ -6,12 +6,6 @@ Imports System.Globalization
 <Collection("Globals")>
 Public Class GraphViewerTests
 
-    Private Shared ReadOnly Property Main As MDIParent1
-        Get
-            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
-        End Get
-    End Property
-
     ' Two variables, the AVG wind speed and the MAX pressure; the pressure of the second and fourth
     ' records is an error. The header ends its lines with CRLF, the records with LF, as the recorder
     ' does.
@@ -316,26 +310,22 @@ Friend Class DialoghiComuni
     ' The file name typed in a file dialog, then Save or Open.
     Public Shared Function NomeFile(ByVal percorso As String) As Action(Of Form)
         Return Sub(f)
-                   Tutti(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = percorso
-                   Tutti(f).OfType(Of Button).First(Function(b) b.Visible AndAlso (b.Text = "Save" OrElse b.Text = "Open")).PerformClick()
+                   Dialoghi.Tutti(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = percorso
+                   Dialoghi.Tutti(f).OfType(Of Button).First(Function(b) b.Visible AndAlso (b.Text = "Save" OrElse b.Text = "Open")).PerformClick()
                End Sub
     End Function
 
     ' The dialog confirmed as it is.
     Public Shared Function Conferma() As Action(Of Form)
-        Return Sub(f) Tutti(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+        Return Sub(f) Dialoghi.Tutti(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
     End Function
 
     ' A colour chosen in the colour dialog (it shows the colour given to its component), then OK.
     Public Shared Function Colore(ByVal dialogo As ColorDialog, ByVal c As Color) As Action(Of Form)
         Return Sub(f)
                    dialogo.Color = c
-                   Tutti(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                   Dialoghi.Tutti(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                End Sub
-    End Function
-
-    Private Shared Function Tutti(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Tutti(x)))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

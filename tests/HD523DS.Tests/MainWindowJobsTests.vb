@@ -6,12 +6,6 @@ Public Class MainWindowJobsTests
 
     Private Const PORTA As String = "/dev/ttyUSB11"
 
-    Private Shared ReadOnly Property Main As MDIParent1
-        Get
-            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
-        End Get
-    End Property
-
     Private Shared Function Nomi() As String()
         Return Main.lv1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function

@@ -7,12 +7,6 @@ Public Class MonitorJobsTests
 
     Private Const Porta As String = "/dev/ttyUSB12"
 
-    Private Shared ReadOnly Property Main As MDIParent1
-        Get
-            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
-        End Get
-    End Property
-
     ' Clicks what opens a modal window and runs the action inside that window's message loop: a
     ' Windows Forms timer made on the GUI thread before the click ticks there too. What the action
     ' raises is raised once the click has returned.

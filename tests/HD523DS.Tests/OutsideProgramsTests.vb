@@ -117,10 +117,10 @@ Public Class OutsideProgramsTests
                        Using d = ProgramTests.Avvia("/dev/ttyUSB15")
                            Try
                                File.Delete(log)
-                               ProgramTests.Main.ToolStripMenuItem7.PerformClick()
+                               Main.ToolStripMenuItem7.PerformClick()
                                Assert.True(Gui.Attendi(Function() File.Exists(log), 30000), "loader started")
                                Variabili.Language = "ESP"
-                               ProgramTests.Main.ToolStripMenuItem7.PerformClick()
+                               Main.ToolStripMenuItem7.PerformClick()
                                Assert.True(Gui.Attendi(Function() File.ReadAllLines(log).Length = 2, 30000), "loader started again")
                                Assert.Equal({nome & vbTab & "/dev/ttyUSB15;115200;ITA;8N2",
                                              nome & vbTab & "/dev/ttyUSB15;115200;SPA;8N2"}, File.ReadAllLines(log))
@@ -157,7 +157,7 @@ Public Class OutsideProgramsTests
 
     ' A fresh configuration folder named in the HD52.3D-S.txt beside the program, and no updater
     ' or log left from an earlier run. Returns the configuration folder.
-    Private Shared Function NuovaConfigurazione() As String
+    Friend Shared Function NuovaConfigurazione() As String
         Dim ini = TestEnv.NewIniFolder()
         File.WriteAllText(Cartella & "HD52.3D-S.txt", "EXCHANGEPATH=" & ini)
         File.Delete(Cartella & "programs.log")
@@ -167,7 +167,7 @@ Public Class OutsideProgramsTests
 
     ' The program beside the tests, as its users start it, with the update stand-in as its proxy
     ' (without one, a closed port).
-    Private Shared Function AvviaProgramma(ByVal argomenti As String, ByVal server As Sostituto) As Process
+    Friend Shared Function AvviaProgramma(ByVal argomenti As String, ByVal server As Sostituto) As Process
         Dim exe = Cartella & "HD52.3D-S.exe"
         Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & argomenti) With {.UseShellExecute = False}
         Dim porta = If(server Is Nothing, "9", Text.RegularExpressions.Regex.Match(server.Testo(), "ready on 127\.0\.0\.1:(\d+)").Groups(1).Value)
@@ -176,7 +176,7 @@ Public Class OutsideProgramsTests
         Return Process.Start(psi)
     End Function
 
-    Private Shared Sub Ferma(ByVal p As Process)
+    Friend Shared Sub Ferma(ByVal p As Process)
         If Not p.HasExited Then p.Kill()
         p.WaitForExit()
     End Sub
@@ -204,11 +204,11 @@ Public Class OutsideProgramsTests
 
     ' The program's main window: a new visible window titled like the start-up form but as wide as
     ' the maximised window (the test host may show its own main window on the same display).
-    Private Shared Function FinestraPrincipale(ByVal prima() As String, ByVal secondi As Integer) As Boolean
+    Friend Shared Function FinestraPrincipale(ByVal prima() As String, ByVal secondi As Integer) As Boolean
         Return Attendi(Function() Finestre("HD52.3D-S").Except(prima).Any(Function(id) Text.RegularExpressions.Regex.IsMatch(Xdotool("getwindowgeometry " & id), "Geometry: \d{4,}x")), secondi)
     End Function
 
-    Private Shared Function Finestre(ByVal nome As String) As String()
+    Friend Shared Function Finestre(ByVal nome As String) As String()
         Return Xdotool("search --onlyvisible --name ""^" & Text.RegularExpressions.Regex.Escape(nome) & "$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 

@@ -6,6 +6,13 @@ Imports System.Threading
 ' as a user would, and the instrument stand-in (stubs/instrument) started on a serial port name.
 Public Module Gui
 
+    ' The program's main window, its default instance as the program's own code uses it.
+    Public ReadOnly Property Main As MDIParent1
+        Get
+            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
+        End Get
+    End Property
+
     Private ReadOnly coda As New BlockingCollection(Of Action)
     Private filo As Thread
 
@@ -97,7 +104,7 @@ Public Class Dialoghi
         Next
     End Sub
 
-    Private Shared Function Tutti(ByVal c As Control) As IEnumerable(Of Control)
+    Friend Shared Function Tutti(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Tutti(x)))
     End Function
 

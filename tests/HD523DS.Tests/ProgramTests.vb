@@ -7,12 +7,6 @@ Public Class ProgramTests
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:9/")
     End Sub
 
-    Friend Shared ReadOnly Property Main As MDIParent1
-        Get
-            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
-        End Get
-    End Property
-
     ' Start-up as MyApplication does it with "/input=True;...": FormDownload runs Startup.Main and
     ' opens the main window. (The update check needs the entry assembly, which a test host lacks;
     ' it is run by the start-up test below, through the program itself.)
@@ -51,46 +45,16 @@ Public Class ProgramTests
     ' The program as its users start it: with no update server it reaches the main window.
     <Fact>
     Public Sub Program_StartsToTheMainWindow_WithoutUpdateServer()
-        Dim exe = Path.Combine(TestEnv.Radice(), "src", "bin", "Debug", "net48", "HD52.3D-S.exe")
-        Dim prima = Finestre()
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False}
-        psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:9/"
-        Dim p = Process.Start(psi)
+        OutsideProgramsTests.NuovaConfigurazione()
+        Dim prima = OutsideProgramsTests.Finestre("HD52.3D-S")
+        Dim p = OutsideProgramsTests.AvviaProgramma("", Nothing)
         Try
-            Assert.True(FinestraPrincipaleVisibile(prima, 60), "main window")
+            Assert.True(OutsideProgramsTests.FinestraPrincipale(prima, 60), "main window")
             Assert.False(p.HasExited)
         Finally
-            If Not p.HasExited Then p.Kill()
+            OutsideProgramsTests.Ferma(p)
         End Try
     End Sub
-
-    ' A new visible X window titled like the main window and as wide as the maximised window (the
-    ' start-up form has the same title but is small; windows seen before the start are not counted).
-    Private Shared Function FinestraPrincipaleVisibile(ByVal prima() As String, ByVal secondi As Integer) As Boolean
-        Dim fine = Now.AddSeconds(secondi)
-        Do
-            For Each id In Finestre().Except(prima)
-                Dim geo = Esegui("xdotool", "getwindowgeometry " & id)
-                Dim m = Text.RegularExpressions.Regex.Match(geo, "Geometry: (\d+)x")
-                If m.Success AndAlso CInt(m.Groups(1).Value) >= 1000 Then Return True
-            Next
-            Threading.Thread.Sleep(500)
-        Loop While Now < fine
-        Return False
-    End Function
-
-    Private Shared Function Finestre() As String()
-        Return Esegui("xdotool", "search --onlyvisible --name ""^HD52.3D-S$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
-    End Function
-
-    Private Shared Function Esegui(ByVal programma As String, ByVal argomenti As String) As String
-        Dim psi As New ProcessStartInfo(programma, argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using p = Process.Start(psi)
-            Dim testo = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return testo
-        End Using
-    End Function
 
     <Fact>
     Public Sub StartConnectLiveReadingsDisconnect()

@@ -3,12 +3,6 @@
 <Collection("Globals")>
 Public Class RulesTests
 
-    Private Shared ReadOnly Property Main As MDIParent1
-        Get
-            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
-        End Get
-    End Property
-
     Private Shared ReadOnly Property Setup As FormSetup
         Get
             Return HD52_3D_S.My.MyProject.Forms.FormSetup

@@ -7,12 +7,6 @@ Public Class SetupAndLiveTests
 
     Private Const Porta As String = "/dev/ttyUSB13"
 
-    Private Shared ReadOnly Property Main As MDIParent1
-        Get
-            Return HD52_3D_S.My.MyProject.Forms.MDIParent1
-        End Get
-    End Property
-
     ' The setup window as ProgramTests opens it, once the instrument's setup is read into it.
     Private Shared Function ApriSetup() As FormSetup
         Dim setup = HD52_3D_S.My.MyProject.Forms.FormSetup
