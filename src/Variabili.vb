@@ -150,7 +150,8 @@ Module Variabili
     Public fg_bussola As Integer = -1
     Public fg_japan As Boolean
 
-    ' modelli HD52: indice = codice - 1 (risposta G0 "&HD52 n")
+    ' modelli HD52: indice = codice - 1 (risposta G0 "&HD52 n"); i modelli con pluviometro
+    ' (indici 16-23, 26, 27) finiscono con "-T", la "T" che VerificaRecord_SM e FormSetup cercano
     Public model() As String = {
         "HD52.3D",
         "HD52.C3D",
@@ -168,18 +169,18 @@ Module Variabili
         "HD52.1S/MB",
         "HD52.1S3D",
         "HD52.SO3D",
-        "HD52.SO",
-        "HD52.3D/W",
-        "HD52.SO3D/W",
-        "HD52.SO/W",
-        "HD52.S02",
-        "HD52.3D/S02",
-        "HD52.3D/MB",
-        "HD52.SV02",
+        "HD52.SO-T",
+        "HD52.3D/W-T",
+        "HD52.SO3D/W-T",
+        "HD52.SO/W-T",
+        "HD52.S02-T",
+        "HD52.3D/S02-T",
+        "HD52.3D/MB-T",
+        "HD52.SV02-T",
         "HD52.S2/S02",
         "MC51",
-        "HD52.SV3/W",
-        "HD52.SV3",
+        "HD52.SV3/W-T",
+        "HD52.SV3-T",
         "HD52.C3D/S",
         "MC51 Gens"}
 

@@ -10,7 +10,8 @@ answers each CR-terminated command with one line ending in "|" and CR:
   RU0I         -> connection type (0 RS232, 1 RS485, 2 RS422)
   RCU          -> compass present (Y/N)
   GP           -> the setup record it holds (27 fields plain HD52, 29 rain models, 33 HD51)
-  SM           -> a measurement record whose values change from one reply to the next
+  SM           -> a measurement record whose values change from one reply to the next: 12 fields,
+                  14 with the rain total and rain rate for an HD51 and for the rain models
   CGI<user>, CU0I<n>, CCY/CCN and every setup command (CGH.., CWC.., ..., CAH..) change the
   held record, so a later GP gives back what was sent; they are answered with "&|".
 Usage: hd52_instrument.py [--port /dev/ttyUSB7] [--model N | --hd51 N] [--compass] [--log FILE]
@@ -49,7 +50,7 @@ class Instrument:
             values[12] = "12"   # the data order offers no "E" to the models without wind
         if hd51:
             names += HD51
-            values += HD51_VALUES
+            values += [self.compass] + HD51_VALUES[1:]   # CC as RCU answers it
         elif self.rain:
             names += RAIN
             values += RAIN_VALUES
@@ -79,8 +80,9 @@ class Instrument:
         heading = (t * 7.0) % 360.0
         fields = ["%.2f" % ws, "%.1f" % wd, "%.1f" % temp, "%.1f" % rh, "%.1f" % p, "%.0f" % rad,
                   "%.1f" % roll, "%.1f" % pitch, "%.2f" % ws, "%.1f" % dp, "%.1f" % heading, "0"]
-        # The program takes 14 fields from an HD51 (or a model whose name has a "T"), 12 otherwise.
-        if self.hd51:
+        # An HD51 and the rain models (whose names have a "T" in the program) add the rain total
+        # (mm, summed from the rate) and the rain rate (mm/h) as fields 12 and 13.
+        if self.hd51 or self.rain:
             rate = 2.0 + 2.0 * math.sin(t / 9.0)
             self.rain_total += rate / 3600.0
             fields += ["%.3f" % self.rain_total, "%.1f" % rate]

@@ -27,7 +27,7 @@ Public Class MonitorJobsTests
         If errore IsNot Nothing Then Throw New Exception(errore.Message, errore)
     End Sub
 
-    Private Shared Function Numero(ByVal campo As String) As Double
+    Friend Shared Function Numero(ByVal campo As String) As Double
         Return Double.Parse(campo.Trim, CultureInfo.InvariantCulture)
     End Function
 

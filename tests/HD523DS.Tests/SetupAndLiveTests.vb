@@ -38,15 +38,24 @@ Public Class SetupAndLiveTests
         Assert.True(Gui.Attendi(Function() Main.Label26.Text <> ora), "next record")
     End Sub
 
-    ' Save writes the configuration file, Load reads it back into the controls; every page shows
-    ' from its header.
+    ' A rain model (18, HD52.3D/W-T): the rain gauges show the rain total and rate of an SM record
+    ' sent; Save writes the configuration file, Load reads it back into the controls; every page
+    ' shows from its header; a changed rain unit and resolution go out as CGUR and CRT on Apply.
     <Fact>
     Public Sub SetupWindow_SavesAndLoadsTheConfiguration_AndShowsEveryPage()
-        Using s As New Strumento("--model 1", Porta)
+        Dim registro = Path.Combine(Path.GetTempPath(), "hd52tests", Guid.NewGuid().ToString("N") & ".log")
+        Directory.CreateDirectory(Path.GetDirectoryName(registro))
+        Using s As New Strumento("--model 18 --log """ & registro & """", Porta)
             Gui.Esegui(Sub()
                            Using d = ProgramTests.Avvia(s.Porta)
                                Try
                                    ProgramTests.Connetti()
+                                   Dim pioggia = Function() (Main.GaugeContainer7.NumericIndicators("Indicator7").Value, Main.GaugeContainer8.NumericIndicators("Indicator8").Value)
+                                   Assert.True(Gui.Attendi(Function()
+                                                               Dim v = pioggia()
+                                                               Return v.Item1 > 0 AndAlso File.ReadAllLines(registro).Where(Function(r) r.StartsWith("SM -> ")).Select(Function(r) r.Substring(6).Split(";"c)).
+                                                                   Any(Function(c) c.Length = 14 AndAlso MonitorJobsTests.Numero(c(12)) = v.Item1 AndAlso MonitorJobsTests.Numero(c(13)) = v.Item2)
+                                                           End Function, 20000), "rain shown: " & pioggia().ToString())
                                    Dim setup = ApriSetup()
 
                                    ' Header (panel, caption or picture) and the page it shows.
@@ -65,7 +74,7 @@ Public Class SetupAndLiveTests
                                    Using dialogo As New DialoghiComuni(DialoghiComuni.NomeFile(cfg))
                                        setup.Button_Save_Cfg.PerformClick()
                                    End Using
-                                   Assert.Equal({"#HD52 CONFIGURATION FILE", "USER01;0;50;1;0;1;1;1;0;0;2;1;5;E;10;4;0;0;1;8;4;0;0;0;1;5;0;3;N"}, File.ReadAllLines(cfg))
+                                   Assert.Equal({"#HD52 CONFIGURATION FILE", "USER01;0;50;1;0;1;1;1;0;0;2;1;5;E;10;4;0;0;1;8;4;0;0;0;1;5;0;3;1;200;N"}, File.ReadAllLines(cfg))
 
                                    ' Load puts the saved values back over the ones changed.
                                    setup.NumericUpDown5.Value = 0.9D
@@ -78,6 +87,14 @@ Public Class SetupAndLiveTests
                                    Assert.Equal("USER01", setup.TextBox1.Text)
                                    Assert.Equal(10D, setup.NumericUpDown7.Value)
                                    Assert.True(setup.Button_Apply.Enabled)
+
+                                   setup.ComboBox32.Text = Variabili.strUmTotalRainFall(1)
+                                   setup.NumericUpDown11.Value = 0.5D
+                                   setup.Button_Apply.PerformClick()
+                                   Assert.True(Gui.Attendi(Function()
+                                                               Dim righe = File.ReadAllLines(registro)
+                                                               Return righe.Contains("CGUR2 -> &") AndAlso righe.Contains("CRT500 -> &")
+                                                           End Function, 30000), "CGUR and CRT sent")
                                Finally
                                    ChiudiSetup()
                                    ProgramTests.Chiudi()
