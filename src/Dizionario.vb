@@ -10,10 +10,17 @@ Module Dizionario
     Private testi As New Dictionary(Of Integer, String)
 
     ''' <summary>
-    ''' Returns the loaded text, or "" for an unknown number or before any load.
+    ''' Returns the loaded text, or "" for an unknown number. Asked while nothing is loaded, it
+    ''' first loads the texts of Variabili.Language; without their file it answers "".
     ''' </summary>
     Public Function StringaTesto(ByVal n As Integer) As String
         Dim testo As String = Nothing
+        If testi.Count = 0 Then
+            Try
+                CaricaLabel()
+            Catch ex As Exception
+            End Try
+        End If
         If testi.TryGetValue(n, testo) Then Return testo
         Return ""
     End Function

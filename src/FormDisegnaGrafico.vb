@@ -917,7 +917,7 @@ Public Class FormDisegnaGrafico
                 .ActiveCell.Worksheet.SaveAs(filenameExcel)
             End With
 
-            ReleaseComObject(xlApp)
+            If IsComObject(xlApp) Then ReleaseComObject(xlApp)
             xlApp = Nothing
 
             Dim Msg5 As String

@@ -404,14 +404,6 @@ Partial Public Class FormSetup
                 End Try
             Next
         End If
-        If Variabili.InfoStrumento.InstrModel.Contains("HD51") Then
-            str.Append(";")
-            str.Append(campiConfSalv(28) & ";")   '   buzzer e contra rotante non si mettono
-            str.Append(campiConfSalv(29) & ";")
-            str.Append(campiConfSalv(30))
-            str.Append(campiConfSalv(31))
-            str.Append(campiConfSalv(32))
-        End If
         strConf = str.ToString
         strConf = strConf.Trim
         ' The loop always leaves a trailing ";", and only one is removed. For example,

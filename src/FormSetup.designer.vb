@@ -2805,7 +2805,7 @@ Partial Class FormSetup
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(120, 26)
         Me.Button4.TabIndex = 6
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "Reset statistics..."
         Me.Button4.UseVisualStyleBackColor = True
         '
         'Button5
@@ -2814,7 +2814,7 @@ Partial Class FormSetup
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(120, 26)
         Me.Button5.TabIndex = 7
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = "Reset buffers"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Panel27

@@ -403,7 +403,7 @@ Partial Class MDIParent1
         '
         Me.ViewSerialCommandToolStripMenuItem.Name = "ViewSerialCommandToolStripMenuItem"
         Me.ViewSerialCommandToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.ViewSerialCommandToolStripMenuItem.Text = "Serial commands"
+        Me.ViewSerialCommandToolStripMenuItem.Text = "Serial command panel"
         '
         'ToolStripSeparator6
         '

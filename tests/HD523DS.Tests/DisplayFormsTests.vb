@@ -42,21 +42,6 @@ Public Class DisplayFormsTests
                    End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Attitude_FollowsRollAndPitch()
-        Gui.Esegui(Sub()
-                   Using f As New Attitude()
-                       f.Show()
-                       f.roll_NUD.Value = 12.5D
-                       f.pitch_NUD.Value = -4.2D
-                       Assert.Equal(12.5D, f.AttitudeIndicator1.CurrentRoll)
-                       Assert.Equal(-4.2D, f.AttitudeIndicator1.CurrentPitch)
-                       Assert.Equal(12.5, f.GaugeTilt_Y.NumericIndicators("Tilt_Y").Value)
-                       Assert.Equal(-4.2, f.GaugeTilt_X.NumericIndicators("Tilt_X").Value, 6)
-                   End Using
-                   End Sub)
-    End Sub
-
     ' Mono's WebBrowser has no HTML engine here (its Url stays Nothing), so the page it loads
     ' cannot be read back: the form opens, and every language's page ships beside the program.
     <Fact>

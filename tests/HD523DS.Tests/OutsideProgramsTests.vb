@@ -70,7 +70,7 @@ Public Class OutsideProgramsTests
 
     ' Excel export of a graph's table: the stand-in writes the cells the viewer sets to the .xls
     ' file, as tab-separated text: the heading, the column titles, then user code, serial number and
-    ' the grid's cells for each row.
+    ' the grid's cells for each row; then message 1297 names the file.
     <Fact>
     Public Sub ExcelExport_WritesTheTitleHeadersAndRows()
         Gui.Esegui(Sub()
@@ -88,6 +88,7 @@ Public Class OutsideProgramsTests
                                    ' The workbook is saved, then a message is shown.
                                    Dim xls = Variabili.DirectoryDati & "prova.xls"
                                    Assert.True(Gui.Attendi(Function() File.Exists(xls) AndAlso d.Visti.Count > messaggi, 30000), "exported")
+                                   Assert.Equal(Dizionario.StringaTesto(1297) & "'" & xls & "'", d.Visti.Last())
                                    Dim righe = File.ReadAllLines(xls)
                                    Assert.Equal(Variabili.IntestazioneExcel, righe(0))
                                    ' Then the grid's five column titles: counter, error code, date and the two variables.

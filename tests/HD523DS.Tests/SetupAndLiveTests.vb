@@ -104,6 +104,45 @@ Public Class SetupAndLiveTests
         End Using
     End Sub
 
+    ' An HD51's setup saved by the window is the 35-field line that its Load reads back.
+    <Fact>
+    Public Sub SetupWindow_HD51_SavedSetupLoadsBack()
+        Using s As New Strumento("--hd51 1", Porta)
+            Gui.Esegui(Sub()
+                           Using d = ProgramTests.Avvia(s.Porta)
+                               Try
+                                   ProgramTests.Connetti()
+                                   Dim setup = ApriSetup()
+                                   Dim valori = Function() (setup.TextBox1.Text, setup.NumericUpDown5.Value, setup.RadioButton39.Checked, setup.NumericUpDown3.Value,
+                                                            setup.NumericUpDown4.Value, setup.ComboBox5.Text, setup.ComboBox29.Text)
+                                   Dim letti = valori()
+                                   Dim cfg = Variabili.DirectoryDati & "setup51.txt"
+                                   Using dialogo As New DialoghiComuni(DialoghiComuni.NomeFile(cfg))
+                                       setup.Button_Save_Cfg.PerformClick()
+                                   End Using
+                                   Assert.Equal(35, File.ReadAllLines(cfg)(1).Split(";"c).Length)
+
+                                   setup.TextBox1.Text = "OTHER"
+                                   setup.NumericUpDown5.Value = 0.9D
+                                   setup.RadioButton39.Checked = Not letti.Item3
+                                   setup.NumericUpDown3.Value = 24D
+                                   setup.NumericUpDown4.Value = 30D
+                                   setup.ComboBox5.SelectedIndex = 2
+                                   setup.ComboBox29.SelectedIndex = 1
+                                   Assert.NotEqual(letti, valori())
+                                   Using dialogo As New DialoghiComuni(DialoghiComuni.NomeFile(cfg))
+                                       setup.Button_Load_Cfg.PerformClick()
+                                   End Using
+                                   Assert.Equal(letti, valori())
+                               Finally
+                                   ChiudiSetup()
+                                   ProgramTests.Chiudi()
+                               End Try
+                           End Using
+                       End Sub)
+        End Using
+    End Sub
+
     ' Test overrides replace the values shown; the altitudes and decimals applied are written to
     ' qfe_qnh.txt and resolution.txt and change QNH and the decimals shown; Reset statistics
     ' (Button5, and Button4 on Yes) restarts the wind statistics.

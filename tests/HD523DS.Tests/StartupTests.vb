@@ -51,6 +51,31 @@ Public Class StartupTests
         Dizionario.CaricaLabel()
     End Sub
 
+    ' A text asked for before any load, as FormDownload's error message is when the form is made,
+    ' is that of Variabili.Language; without its file it is "".
+    <Fact>
+    Public Sub StringaTesto_BeforeAnyLoad_LoadsTheLanguage()
+        Variabili.Language = "ENG"
+        Dizionario.CaricaLabel()
+        Dim eng As String = Dizionario.StringaTesto(1113)
+        Dim testi = GetType(Dizionario).GetField("testi", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Try
+            testi.SetValue(Nothing, New Dictionary(Of Integer, String))
+            Variabili.Language = "XXX"
+            Assert.Equal("", Dizionario.StringaTesto(1113))
+
+            Variabili.Language = "ENG"
+            Gui.Esegui(Sub()
+                           Using f As New FormDownload()
+                               Assert.Equal(eng, TestEnv.Privato(f, "m_ErrorMessage"))
+                           End Using
+                       End Sub)
+        Finally
+            Variabili.Language = "ITA"
+            Dizionario.CaricaLabel()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CodeTables_KnownAndUnknown()
         Assert.Equal("samplemax", ModuleCoverti.ConvertiCodiciToStringhe("3"))
