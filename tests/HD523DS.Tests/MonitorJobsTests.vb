@@ -225,9 +225,7 @@ Public Class MonitorJobsTests
     ' compass (field 10) of the SM records, as the stand-in logs them.
     <Fact>
     Public Sub Attitude_FollowsRollPitchAndCompassOfTheSMRecords()
-        Dim registro = Path.Combine(Path.GetTempPath(), "hd52tests", Guid.NewGuid().ToString("N") & ".log")
-        Directory.CreateDirectory(Path.GetDirectoryName(registro))
-        Using s As New Strumento("--hd51 1 --compass --log """ & registro & """", Porta)
+        Using s As New Strumento("--hd51 1 --compass", Porta)
             Gui.Esegui(Sub()
                            Using d = ProgramTests.Avvia(s.Porta)
                                Try
@@ -240,8 +238,7 @@ Public Class MonitorJobsTests
                                    Dim visti As New HashSet(Of (Double, Double, Double))
                                    ' Each value shown is that of one SM record; at least two different ones go by.
                                    Assert.True(Gui.Attendi(Function()
-                                                               Dim inviati = File.ReadAllLines(registro).Where(Function(r) r.StartsWith("SM -> ")).Select(Function(r) r.Substring(6).Split(";"c)).
-                                                                   Select(Function(c) (Numero(c(6)), Numero(c(7)), Numero(c(10))))
+                                                               Dim inviati = s.RecordSM().Select(Function(c) (Numero(c(6)), Numero(c(7)), Numero(c(10))))
                                                                Dim v = mostrato()
                                                                If inviati.Contains(v) AndAlso CDbl(a.AttitudeIndicator1.CurrentRoll) = v.Item1 AndAlso CDbl(a.AttitudeIndicator1.CurrentPitch) = v.Item2 Then visti.Add(v)
                                                                Return visti.Count >= 2

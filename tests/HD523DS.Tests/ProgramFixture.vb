@@ -120,21 +120,34 @@ Public Class Dialoghi
     End Sub
 End Class
 
-' The instrument stand-in, started on its own serial port name for the test.
+' The instrument stand-in, started on its own serial port name for the test; it logs each command
+' and its reply ("cmd -> reply") to a file of its own.
 Public Class Strumento
     Implements IDisposable
 
     Public ReadOnly Porta As String
+    Public ReadOnly Registro As String = Path.Combine(Path.GetTempPath(), "hd52tests", Guid.NewGuid().ToString("N") & ".log")
     Private ReadOnly processo As Process
 
     Public Sub New(ByVal argomenti As String, Optional ByVal porta As String = "/dev/ttyUSB9")
         Me.Porta = porta
+        Directory.CreateDirectory(Path.GetDirectoryName(Registro))
         Dim script = Path.Combine(TestEnv.Radice(), "stubs", "instrument", "hd52_instrument.py")
-        Dim psi As New ProcessStartInfo("python3", """" & script & """ --port " & porta & " " & argomenti) With {
+        Dim psi As New ProcessStartInfo("python3", """" & script & """ --port " & porta & " --log """ & Registro & """ " & argomenti) With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         processo = Process.Start(psi)
         processo.StandardOutput.ReadLine()
     End Sub
+
+    ' The lines logged so far.
+    Public Function Righe() As String()
+        Return File.ReadAllLines(Registro)
+    End Function
+
+    ' The fields of each SM record sent so far.
+    Public Function RecordSM() As IEnumerable(Of String())
+        Return Righe().Where(Function(r) r.StartsWith("SM -> ")).Select(Function(r) r.Substring(6).Split(";"c))
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not processo.HasExited Then processo.Kill()

@@ -43,9 +43,7 @@ Public Class SetupAndLiveTests
     ' shows from its header; a changed rain unit and resolution go out as CGUR and CRT on Apply.
     <Fact>
     Public Sub SetupWindow_SavesAndLoadsTheConfiguration_AndShowsEveryPage()
-        Dim registro = Path.Combine(Path.GetTempPath(), "hd52tests", Guid.NewGuid().ToString("N") & ".log")
-        Directory.CreateDirectory(Path.GetDirectoryName(registro))
-        Using s As New Strumento("--model 18 --log """ & registro & """", Porta)
+        Using s As New Strumento("--model 18", Porta)
             Gui.Esegui(Sub()
                            Using d = ProgramTests.Avvia(s.Porta)
                                Try
@@ -53,8 +51,7 @@ Public Class SetupAndLiveTests
                                    Dim pioggia = Function() (Main.GaugeContainer7.NumericIndicators("Indicator7").Value, Main.GaugeContainer8.NumericIndicators("Indicator8").Value)
                                    Assert.True(Gui.Attendi(Function()
                                                                Dim v = pioggia()
-                                                               Return v.Item1 > 0 AndAlso File.ReadAllLines(registro).Where(Function(r) r.StartsWith("SM -> ")).Select(Function(r) r.Substring(6).Split(";"c)).
-                                                                   Any(Function(c) c.Length = 14 AndAlso MonitorJobsTests.Numero(c(12)) = v.Item1 AndAlso MonitorJobsTests.Numero(c(13)) = v.Item2)
+                                                               Return v.Item1 > 0 AndAlso s.RecordSM().Any(Function(c) c.Length = 14 AndAlso MonitorJobsTests.Numero(c(12)) = v.Item1 AndAlso MonitorJobsTests.Numero(c(13)) = v.Item2)
                                                            End Function, 20000), "rain shown: " & pioggia().ToString())
                                    Dim setup = ApriSetup()
 
@@ -92,7 +89,7 @@ Public Class SetupAndLiveTests
                                    setup.NumericUpDown11.Value = 0.5D
                                    setup.Button_Apply.PerformClick()
                                    Assert.True(Gui.Attendi(Function()
-                                                               Dim righe = File.ReadAllLines(registro)
+                                                               Dim righe = s.Righe()
                                                                Return righe.Contains("CGUR2 -> &") AndAlso righe.Contains("CRT500 -> &")
                                                            End Function, 30000), "CGUR and CRT sent")
                                Finally
