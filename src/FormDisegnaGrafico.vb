@@ -200,6 +200,7 @@ Public Class FormDisegnaGrafico
             NumericUpDownMAX.Value = Convert.ToDecimal(zg1.GraphPane.YAxisList(rdbIndex).Scale.Max)
             fg_ini = False
         Catch ex As Exception
+            fg_ini = False
         End Try
     End Sub
     '********************************************************
@@ -696,6 +697,7 @@ Public Class FormDisegnaGrafico
                 gpan.YAxisList(j).ResetAutoScale(gpan, gr)
                 max_var(j) = gpan.YAxisList(j).Scale.Max
                 min_var(j) = gpan.YAxisList(j).Scale.Min
+                gr.Dispose()
             Next
             '**************************************************************************
 
@@ -776,6 +778,8 @@ Public Class FormDisegnaGrafico
             zg1.SuspendLayout()
             endx = DateTime.Now
             Dim totalTime As System.TimeSpan = endx.Subtract(start)  'gives the elapsed time
+            zg1.ResumeLayout()
+            Me.ResumeLayout()
 
 
         End If
@@ -785,7 +789,9 @@ Public Class FormDisegnaGrafico
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
         ' The chart is saved as graph.jpg in DirectoryIni before the print preview opens.
-        zg1.GraphPane.GetImage.Save(DirectoryIni & "graph.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        Dim immagine As Image = zg1.GraphPane.GetImage
+        immagine.Save(DirectoryIni & "graph.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        immagine.Dispose()
 
         If SetupThePrinting() = True Then
             Dim myPrintPreviewDialog As New PrintPreviewDialog
@@ -1173,9 +1179,12 @@ Public Class FormDisegnaGrafico
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Button3.Enabled = False
-        Load_Excel_Details()
-        Button3.Enabled = True
+        ' The export reads the grid and shows its messages, so it runs on the window's thread.
+        Me.Invoke(Sub()
+                      Button3.Enabled = False
+                      Load_Excel_Details()
+                      Button3.Enabled = True
+                  End Sub)
 
     End Sub
 

@@ -53,7 +53,7 @@ Public Class FormDownload
 
     Public Sub ChangeTexts(ByVal length As Long, ByVal position As Integer, ByVal percent As Integer, ByVal speed As Double)
         Label3.Text = StringaTesto(1207) & Math.Round(length / 1024.0, 2) & " KB"
-        Label4.Text = StringaTesto(1209) & Math.Round(position / 1024.0, 2) & " KB of " & Math.Round(length / 1024.0, 2) & "KB (" & ProgressBar1.Value & "%)"
+        Label4.Text = StringaTesto(1209) & Math.Round(position / 1024.0, 2) & " KB of " & Math.Round(length / 1024.0, 2) & "KB (" & percent & "%)"
         If speed = -1 Then
             Label2.Text = StringaTesto(1210)
         Else
@@ -97,6 +97,7 @@ Public Class FormDownload
         Dim watch As New Stopwatch
         Dim speed As Double = -1
         Dim swcount As Integer = 0
+        Dim swbytes As Integer = 0
 
         Do
             If Me.BackgroundWorker1.CancellationPending Then
@@ -109,7 +110,8 @@ Public Class FormDownload
             Dim buffer(buffer_size - 1) As Byte
             Dim read As Integer = response.GetResponseStream.Read(buffer, 0, buffer_size)
             position += read
-            Dim percent As Int16 = ((position * 100) / file_length)
+            ' Without a length from the server no share can be told, and 0 is shown.
+            Dim percent As Int16 = If(file_length > 0, (CLng(position) * 100) / file_length, 0)
             Me.Invoke(c, New Object() {file_length, position, percent, speed})
 
             If read = 0 Then
@@ -121,10 +123,12 @@ Public Class FormDownload
 
             watch.Stop()
             swcount += 1
+            swbytes += read
             If swcount >= 5 Then
-                speed = 20480 / (watch.ElapsedMilliseconds / 1000)
+                speed = swbytes / (watch.ElapsedMilliseconds / 1000)
                 watch.Reset()
                 swcount = 0
+                swbytes = 0
             End If
 
 

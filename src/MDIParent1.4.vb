@@ -417,6 +417,7 @@ Partial Public Class MDIParent1
 
                         End If
                         ListBox1.Items.Clear()
+                        Cursor = Cursors.Default
                         Return
                     Case Else
 
@@ -538,6 +539,7 @@ Partial Public Class MDIParent1
             End If
         Catch ex As Exception
             Dim aa As String = ""
+            lv1.EndUpdate()
         End Try
 
     End Sub

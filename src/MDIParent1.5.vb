@@ -464,22 +464,22 @@ Partial Public Class MDIParent1
                 Dim result As DialogResult
                 result = MessageBox.Show(StringaTesto(1093) & " " + lv1.SelectedItems.Count.ToString + " " & StringaTesto(1094), StringaTesto(1092), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                 If result = System.Windows.Forms.DialogResult.Yes Then
-                    ' The first selected item decides whether every selected entry is removed with
-                    ' Directory.Delete or File.Delete.
+                    ' Each selected entry is removed with Directory.Delete or File.Delete as it is a
+                    ' folder or a file, whatever the first selected item is.
                     If csi.IsFolder Then			'delete folder
                         For i = 0 To lv1.Items.Count - 1
                             If lv1.Items(i).Selected Then
                                 csi = lv1.Items(i).Tag
                                 ' The True argument deletes the folder together with all of its
                                 ' contents.
-                                Directory.Delete(csi.Path, True)
+                                If csi.IsFolder Then Directory.Delete(csi.Path, True) Else File.Delete(csi.Path)
                             End If
                         Next i
                     Else
                         For i = 0 To lv1.Items.Count - 1	'delete file
                             If lv1.Items(i).Selected Then
                                 csi = lv1.Items(i).Tag
-                                File.Delete(csi.Path)
+                                If csi.IsFolder Then Directory.Delete(csi.Path, True) Else File.Delete(csi.Path)
                             End If
                         Next i
                     End If
@@ -693,6 +693,7 @@ Partial Public Class MDIParent1
                     ' The list is cleared both after the graph dialog closes and when the file
                     ' parameters cannot be read.
                     ListBox1.Items.Clear()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
 

@@ -113,11 +113,11 @@ Module Startup
         DirectoryDati = DirectoryDati.Replace("USERPATH=", "")
         DirectoryDati = DirectoryDati.Trim()
 
-        ' When the data folder is missing it is created, and DirUser.txt is rewritten with the
-        ' default path while DirectoryDati keeps the path just read.
-        If Not System.IO.Directory.Exists(DirectoryDati) Then
+        ' When the data folder is missing it is created, and DirUser.txt keeps the path just read.
+        ' An empty path takes the default below.
+        If DirectoryDati <> "" AndAlso Not System.IO.Directory.Exists(DirectoryDati) Then
             System.IO.Directory.CreateDirectory(DirectoryDati)
-            File.WriteAllText(DirectoryIni & "DirUser.txt", "USERPATH=" & Radice & "\Galdetix\HD52.3D-S\", System.Text.Encoding.ASCII)
+            File.WriteAllText(DirectoryIni & "DirUser.txt", "USERPATH=" & DirectoryDati, System.Text.Encoding.ASCII)
         End If
         'directory predefinita
         If DirectoryDati = "" Then

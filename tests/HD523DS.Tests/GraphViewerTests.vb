@@ -143,6 +143,10 @@ Public Class GraphViewerTests
                                        f.chk(1).Checked = True
                                        Assert.Equal(1100.0, riquadro.YAxisList(1).Scale.Max)
                                        Assert.Equal(900.0, riquadro.YAxisList(1).Scale.Min)
+
+                                       ' Resized, the window lays its panels out again.
+                                       f.Width += 100
+                                       Assert.Equal(f.ClientSize.Width, f.splitContainer1.Width)
                                    End Sub)
                            Finally
                                ProgramTests.Chiudi()

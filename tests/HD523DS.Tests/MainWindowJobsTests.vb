@@ -159,6 +159,8 @@ Public Class MainWindowJobsTests
                                Seleziona(Path.GetFileName(d32))
                                Assert.True(Modale(Of FormDisegnaGrafico)(Sub() Main.ToolStripMenuItem2.PerformClick(),
                                    Sub(f) Assert.Contains(Path.GetFileName(d32), f.Text)), "graph viewer")
+                               ' The wait cursor of the loading goes once the viewer is closed.
+                               Assert.Equal(Cursors.Default, Main.Cursor)
 
                                Seleziona("note.txt")
                                Assert.False(Modale(Of Form)(Sub() Main.ToolStripMenuItem2.PerformClick()))
@@ -171,7 +173,7 @@ Public Class MainWindowJobsTests
     End Sub
 
     ' Job 2, Delete: the question names what goes; No keeps it, Yes removes a file, a folder with
-    ' what it holds, or every selected file.
+    ' what it holds, every selected file, or every selected folder and file.
     <Fact>
     Public Sub Delete_AsksFirst_ThenRemovesTheFileTheFolderOrEverySelectedFile()
         Gui.Esegui(Sub()
@@ -179,17 +181,20 @@ Public Class MainWindowJobsTests
                            d.Dispose()
                            Try
                                Dim dati = Variabili.DirectoryDati
-                               For Each f In {"a.txt", "b.txt", "c.txt"}
+                               For Each f In {"a.txt", "b.txt", "c.txt", "d.txt"}
                                    File.WriteAllText(dati & f, f)
                                Next
-                               Directory.CreateDirectory(dati & "Vecchi")
-                               File.WriteAllText(dati & "Vecchi/x.txt", "x")
+                               For Each c In {"Nuovi", "Vecchi"}
+                                   Directory.CreateDirectory(dati & c)
+                                   File.WriteAllText(dati & c & "/x.txt", "x")
+                               Next
 
                                Dim casi = {
-                                   (Scelti:={"a.txt"}, Risposta:="No", Nominato:="'a.txt'", Restano:={"a.txt", "b.txt", "c.txt", "Vecchi"}),
-                                   (Scelti:={"a.txt"}, Risposta:="Yes", Nominato:="'a.txt'", Restano:={"b.txt", "c.txt", "Vecchi"}),
-                                   (Scelti:={"Vecchi"}, Risposta:="Yes", Nominato:="'Vecchi'", Restano:={"b.txt", "c.txt"}),
-                                   (Scelti:={"b.txt", "c.txt"}, Risposta:="Yes", Nominato:=" 2 ", Restano:=New String() {})}
+                                   (Scelti:={"a.txt"}, Risposta:="No", Nominato:="'a.txt'", Restano:={"a.txt", "b.txt", "c.txt", "d.txt", "Nuovi", "Vecchi"}),
+                                   (Scelti:={"a.txt"}, Risposta:="Yes", Nominato:="'a.txt'", Restano:={"b.txt", "c.txt", "d.txt", "Nuovi", "Vecchi"}),
+                                   (Scelti:={"Vecchi"}, Risposta:="Yes", Nominato:="'Vecchi'", Restano:={"b.txt", "c.txt", "d.txt", "Nuovi"}),
+                                   (Scelti:={"b.txt", "Nuovi"}, Risposta:="Yes", Nominato:=" 2 ", Restano:={"c.txt", "d.txt"}),
+                                   (Scelti:={"c.txt", "d.txt"}, Risposta:="Yes", Nominato:=" 2 ", Restano:=New String() {})}
                                For Each c In casi
                                    Mostra(dati)
                                    Seleziona(c.Scelti)

@@ -9,20 +9,26 @@ Public Class OutsideProgramsTests
 
     ' The update server offers a newer version: the question, then the download, the unpacking,
     ' and AutoUpdateSW.exe started beside the program with the program's arguments; the program ends.
+    ' The updater carries 22 MB of data after its code, so the download is past 21 MB.
     <Fact>
     Public Sub Update_NewerVersion_DownloadsUnpacksAndStartsTheUpdater()
         NuovaConfigurazione()
-        Using server As New Sostituto("updateserver/update_server.py", "--port 0 --version 1.0.0.1 --exe """ & Cartella & "Firmware Loader.exe""")
+        Dim grande = Path.Combine(Path.GetTempPath(), "hd52tests", Guid.NewGuid().ToString("N") & ".exe")
+        Dim dati(22 * 1024 * 1024 - 1) As Byte
+        Call New Random(52).NextBytes(dati)
+        File.WriteAllBytes(grande, File.ReadAllBytes(Cartella & "Firmware Loader.exe").Concat(dati).ToArray())
+        Using server As New Sostituto("updateserver/update_server.py", "--port 0 --version 1.0.0.1 --exe """ & grande & """")
             Dim p = AvviaProgramma("/input=False;upd", server)
             Try
                 Assert.True(Clicca("Yes", 60), "question")
                 Assert.True(p.WaitForExit(60000), "the program ends")
                 Assert.True(Attendi(Function() File.Exists(Cartella & "programs.log"), 30), "updater started")
                 Assert.Equal({"AutoUpdateSW.exe" & vbTab & "/input=False;upd"}, File.ReadAllLines(Cartella & "programs.log"))
-                Assert.True(File.Exists(Path.Combine(Cartella, "Update", "AutoUpdateSW.exe")), "unpacked")
+                Assert.Equal(New FileInfo(grande).Length, New FileInfo(Path.Combine(Cartella, "Update", "AutoUpdateSW.exe")).Length)
                 Assert.Contains("/HD52.3D-S_Ver_1001.zip HTTP/1.0"" 200", server.Testo())
             Finally
                 Ferma(p)
+                File.Delete(grande)
             End Try
         End Using
     End Sub
@@ -84,6 +90,8 @@ Public Class OutsideProgramsTests
                                Using f As New FormDisegnaGrafico()
                                    f.Show()
                                    Dim messaggi = d.Visti.Count
+                                   ' The export touches the window's controls only from its own thread.
+                                   Control.CheckForIllegalCrossThreadCalls = True
                                    f.Button3.PerformClick()
                                    ' The workbook is saved, then a message is shown.
                                    Dim xls = Variabili.DirectoryDati & "prova.xls"
@@ -98,6 +106,7 @@ Public Class OutsideProgramsTests
                                                  "SITE7" & vbTab & "19012345" & vbTab & "2" & vbTab & "00" & vbTab & "24/05/01 10:00:05" & vbTab & "1.70" & vbTab & "ERR"}, righe.Skip(2))
                                End Using
                            Finally
+                               Control.CheckForIllegalCrossThreadCalls = False
                                ProgramTests.Chiudi()
                            End Try
                        End Using

@@ -29,6 +29,20 @@ Public Class StartupTests
         Assert.Equal(250.0, Variabili.Level_airport)
         Assert.Equal(12.0, Variabili.Level_sensor)
         Assert.Equal("ENG", Variabili.Language)
+
+        ' A data folder set in DirUser.txt that does not exist yet is made, used and kept.
+        Dim nuova = Path.Combine(Path.GetDirectoryName(ini.TrimEnd(Path.DirectorySeparatorChar)), "nuova") & Path.DirectorySeparatorChar
+        File.WriteAllText(ini & "DirUser.txt", "USERPATH=" & nuova)
+        Variabili.DirectoryMonitor = TestEnv.MonitorSubfolder
+        Startup.Main()
+        Assert.Equal(nuova, Variabili.DirectoryDati)
+        Assert.True(Directory.Exists(nuova))
+        Assert.Equal("USERPATH=" & nuova, File.ReadAllText(ini & "DirUser.txt"))
+        ' With no path after the key, the default data folder.
+        File.WriteAllText(ini & "DirUser.txt", "USERPATH=")
+        Variabili.DirectoryMonitor = TestEnv.MonitorSubfolder
+        Startup.Main()
+        Assert.EndsWith("\Galdetix\HD52.3D-S\", Variabili.DirectoryDati)
     End Sub
 
     <Fact>
