@@ -523,8 +523,8 @@ Partial Public Class FormSetup
 
         For i As Integer = 0 To temp.Length - 1
             ' The prefix test runs before Trim, so an indented "#" line is taken as configuration.
-            ' An empty line is also taken, and it yields a single empty element.
-            If Not temp(i).StartsWith("#") Then
+            ' An empty line is skipped.
+            If Not temp(i).StartsWith("#") AndAlso temp(i).Trim <> "" Then
                 If Not temp(i).StartsWith("/*#@") Then
                     strConf = temp(i).Trim
                     Exit For

@@ -107,6 +107,8 @@ Partial Public Class FormSetup
         End Select
         '-----------------------------------------------------
         '10 Language
+        ' An empty field has no character to test and is refused.
+        If campi(10) = "" Then Return False
         car = Convert.ToByte(Asc(campi(10)))
         ' Only the first character of the field is tested. It must be an ASCII digit (48 to 57),
         ' an uppercase letter (65 to 90) or a lowercase letter (97 to 122). The rest of the field
@@ -211,6 +213,7 @@ Partial Public Class FormSetup
         If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
         '-----------------------------------------------------
         ' 23 Type of detector-   A = H2,  B = %vol
+        If campi(23) = "" Then Return False
         car = Convert.ToByte(Asc(campi(23)))
         If car < 48 Then Return False
         If car > 122 Then Return False
@@ -406,6 +409,7 @@ Partial Public Class FormSetup
         End Select
         '-----------------------------------------------------
         '10 Language
+        If campi(10) = "" Then Return False
         car = Convert.ToByte(Asc(campi(10)))
         ' Same first-character test as the current rules: an ASCII digit or letter only.
         If car < 48 Then Return False
@@ -504,6 +508,7 @@ Partial Public Class FormSetup
         If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
         '-----------------------------------------------------
         ' 23 Type of detector-   A = H2,  B = %vol
+        If campi(23) = "" Then Return False
         car = Convert.ToByte(Asc(campi(23)))
         If car < 48 Then Return False
         If car > 122 Then Return False

@@ -105,23 +105,23 @@ Partial Public Class FormSetup
                 nUMW_DecimalPlaces = 3
                 nUMW_INC = 0.001
                 nUMW_MIN = 0
-                ' This maximum equals one raw unit, since 1 cm/s is 0.036 km/h. The knots and mph
-                ' maxima below are likewise the factor for one raw unit.
-                nUMW_MAX = 0.036
+                ' Each maximum is 100 cm/s in that unit, as 1 m/s and 100 cm/s above: 3.6 km/h,
+                ' 1.9438 knots, 2.2369 mph.
+                nUMW_MAX = 3.6
                 tmp_valD = tmp_valD * 0.036
 
             Case "knots"
                 nUMW_DecimalPlaces = 3
                 nUMW_INC = 0.001
                 nUMW_MIN = 0
-                nUMW_MAX = 0.019438
+                nUMW_MAX = 1.9438
                 tmp_valD = tmp_valD * 0.019438
 
             Case "mph"
                 nUMW_DecimalPlaces = 3
                 nUMW_INC = 0.001
                 nUMW_MIN = 0
-                nUMW_MAX = 0.022369
+                nUMW_MAX = 2.2369
                 tmp_valD = tmp_valD * 0.022369
 
         End Select
@@ -139,7 +139,7 @@ Partial Public Class FormSetup
             Try
                 ' NumericUpDown throws when Value is outside Minimum to Maximum. The catch sets
                 ' the maximum in both directions, so a value below the minimum also ends up at the
-                ' maximum. For example, km/h raw 50 gives 1.8, which is above 0.036, so 0.036 is
+                ' maximum. For example, km/h raw 150 gives 5.4, which is above 3.6, so 3.6 is
                 ' shown.
                 .Value = tmp_valD
             Catch ex As Exception

@@ -27,8 +27,8 @@ Partial Public Class FormSetup
             Dim txt As String = OpenFileDialog1.SafeFileName
             Dim txtd As String = OpenFileDialog1.FileName
             Dim finf As New System.IO.FileInfo(txtd)
-            ' The extension test is case-sensitive, so a file ending in .TXT is not parsed.
-            If finf.Extension = ".txt" Then
+            ' The extension test ignores case, as the dialog's filter does.
+            If finf.Extension.ToLower = ".txt" Then
                 If Not ParserConf(OpenFileDialog1.FileName) Then
                 End If
                 ' Apply is enabled whatever ParserConf returns.

@@ -177,7 +177,15 @@ Public Class FormSetupMonitor
             UpDown_HH.Value = Convert.ToDecimal(iniMemoFile_Hour)
             UpDown_MIN.Value = Convert.ToDecimal(iniMemoFile_Min)
         Catch ex As Exception
-
+            MessageBox.Show(Dizionario.StringaTesto(586), Dizionario.StringaTesto(587), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ' With nothing read, the dialog starts from the settings that Startup writes when the
+            ' file is missing, so that each quantity can be chosen and Apply writes the file again.
+            If parametri Is Nothing Then
+                parametri = "5;1;0000;0;0.00;60.00;0;0.0;360.0;0;-40.0;60.0;0;0.0;100.0;0;600.0;1100.0;0;0;2000;0;-20.0;60.0;0;0;3000000;0;0;3000000".Split(";")
+                parametriTemporanei = parametri
+                ComboBox1.Text = freqsavedata(2)
+                ComboBox4.Text = freqsavefile(0) & Dizionario.StringaTesto(1569)
+            End If
         End Try
     End Sub
 
@@ -375,9 +383,10 @@ Public Class FormSetupMonitor
         stringa = ComboBox4.Text
         If (stringa.Contains(Dizionario.StringaTesto(1570))) Then stringa = stringa.Replace(Dizionario.StringaTesto(1570), "").Trim
         If (stringa.Contains(Dizionario.StringaTesto(1569))) Then stringa = stringa.Replace(Dizionario.StringaTesto(1569), "").Trim
-        freqMemoFile = Convert.ToInt32(stringa)
+        ' Hours in the file, seconds in freqMemoFile, as LeggiParametri reads them.
+        freqMemoFile = Convert.ToInt32(stringa) * 3600
 
-        parametri(1) = freqMemoFile.ToString
+        parametri(1) = (freqMemoFile \ 3600).ToString
 
         'orario inizio registrazione file
         iniMemoFile_Hour = UpDown_HH.Value

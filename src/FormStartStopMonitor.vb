@@ -335,14 +335,14 @@ Public Class FormStartStopMonitor
 
         Dim pres As String = "True"
 
-        ' Models 28 and 29 have no wind columns in their header below. The string "False" is
-        ' converted to Boolean False by VB.
+        ' Models 28 and 29 have no wind columns in their header below, so their wind windows stay
+        ' hidden.
         If (modeloStrumento = 28) Or (modeloStrumento = 29) Then
-            Me.Visible = "False"
+            pres = "False"
         End If
 
-        ' Wind speed and direction are always loaded with pres = "True", before the per-model
-        ' Select.
+        ' Wind speed and direction are loaded before the per-model Select, with pres = "True"
+        ' but for models 28 and 29.
         CaricaValori(0, strWindSpeed, pres, umW)
 
         CaricaValori(1, strWindAzimuth, pres, um_WindAzimuth)
@@ -1212,10 +1212,10 @@ Public Class FormStartStopMonitor
                 varMonitor(i) = dato(i)
                 varMonitorMAX(i) = dato(i)
                 varMonitorMIN(i) = dato(i)
-            Else
+            ElseIf varErrore(i) = "" Then
 
                 ' Measure 7 (TotalRainFall) takes the latest sample as is. All the other measures
-                ' are smoothed.
+                ' are smoothed. A sample that read an error leaves the average as it was.
                 If Not (i = 7) Then
                     ' Exponential running average with weight 1/M, where M is freqMemoRec. For
                     ' example, with freqMemoRec = 10 the weights are M1 = 0.9 and M2 = 0.1, so a
@@ -1491,10 +1491,11 @@ Public Class FormStartStopMonitor
             dataLastRecord = formattaStringToDataOra(newDataMonitor)
 
             ' Min and max restart from this tick's sample for the next interval. A measure that
-            ' read ERR restarts from 0.
+            ' read ERR restarts empty, so its next valid sample sets both.
             For i As Integer = 0 To 8
                 varMonitorMAX(i) = dato(i)
                 varMonitorMIN(i) = dato(i)
+                If varErrore(i) <> "" Then varMonitorMAX(i) = Double.MinValue : varMonitorMIN(i) = Double.MaxValue
 
             Next
 

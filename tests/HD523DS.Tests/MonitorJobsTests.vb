@@ -69,6 +69,29 @@ Public Class MonitorJobsTests
                                    ' Wind direction fixed from 90 to 270.5, pressure automatic.
                                    Assert.Equal({"0", "90", "270.5"}, riga.Skip(6).Take(3))
                                    Assert.Equal("1", riga(15))
+                                   ' The new file every hour, in seconds as the recorder counts it.
+                                   Assert.Equal("1", riga(1))
+                                   Assert.Equal(3600, Variabili.freqMemoFile)
+
+                                   ' Without SetupMonitor.txt the dialog says so and starts from the
+                                   ' defaults, which Apply writes again.
+                                   File.Delete(Variabili.DirectoryIni & "SetupMonitor.txt")
+                                   HD52_3D_S.My.MyProject.Forms.FormSetupMonitor = Nothing
+                                   Dim nuovo = HD52_3D_S.My.MyProject.Forms.FormSetupMonitor
+                                   NelModale(Sub() Main.SetupToolStripMenuItem.PerformClick(),
+                                             Sub()
+                                                 Try
+                                                     Assert.True(Gui.Attendi(Function() nuovo.Visible), "setup monitor shown")
+                                                     nuovo.ComboBox2.SelectedIndex = 1
+                                                     nuovo.ComboBox3.SelectedIndex = 1
+                                                     nuovo.buttonApply.PerformClick()
+                                                 Finally
+                                                     nuovo.buttonExit.PerformClick()
+                                                 End Try
+                                             End Sub)
+                                   Assert.Equal({Dizionario.StringaTesto(586)}, d.Visti)
+                                   riga = File.ReadAllLines(Variabili.DirectoryIni & "SetupMonitor.txt")(1).Split(";"c)
+                                   Assert.Equal({"5", "1", "0000", "0", "0.00", "60.00", "1", "0.0", "360.0"}, riga.Take(9))
                                Finally
                                    ProgramTests.Chiudi()
                                End Try

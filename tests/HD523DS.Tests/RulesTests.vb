@@ -57,6 +57,12 @@ Public Class RulesTests
                        Dim campi = (Comuni & ";N").Split(";"c)
                        campi(4) = "6"
                        Assert.False(Chiama(Setup, "VerificoCampi", CObj(campi)))
+                       ' An empty language (f10) or detector type (f23) is refused too.
+                       For Each i In {10, 23}
+                           campi = (Comuni & ";N").Split(";"c)
+                           campi(i) = ""
+                           Assert.False(Chiama(Setup, "VerificoCampi", CObj(campi)), "f" & i)
+                       Next
                    End Sub)
     End Sub
 
@@ -82,6 +88,15 @@ Public Class RulesTests
                                ' A load that passes leaves the edit tracking on.
                                If c.Item3 Then Assert.False(TestEnv.Privato(Setup, "fg_load"))
                            Next
+                           ' An old instrument's minimum speed, 50 cm/s, shown in km/h.
+                           Variabili.umW = "km/h"
+                           Try
+                               Identita(Variabili.model(0), 0)
+                               Assert.True(Setup.LoadValue(("P28;" & vecchio & ";0").Split(";"c)))
+                               Assert.Equal(1.8D, Setup.NumericUpDown5.Value)
+                           Finally
+                               Variabili.umW = "m/s"
+                           End Try
                            Assert.Empty(d.Visti)
                        End Using
                    End Sub)
