@@ -84,8 +84,8 @@ Public Class FormSetupMonitor
     End Sub
 
     ''' <summary>
-    ''' Uses the first line of the settings file that has no "#". Any exception ends the read
-    ''' silently, and whatever was not yet set keeps its previous value.
+    ''' Uses the first line of the settings file that has no "#". Any exception ends the read with
+    ''' a message, and whatever was not yet set keeps its previous value.
     ''' </summary>
     Private Sub LeggiParametri()
         Dim linea As String = ""
@@ -170,7 +170,7 @@ Public Class FormSetupMonitor
             End Select
 
             ' Field 2 is HHMM. For example, "0730" gives 7 h and 30 min. A shorter string makes
-            ' Substring throw, and the catch below swallows it.
+            ' Substring throw, and the catch below shows message 586.
             iniMemoFile_Hour = Convert.ToInt32(parametri(2).Substring(0, 2))
             iniMemoFile_Min = Convert.ToInt32(parametri(2).Substring(2, 2))
 

@@ -1177,7 +1177,8 @@ Public Class FormStartStopMonitor
         For i As Integer = 0 To 8
             Dim indiceDato As Integer = i + 1
             ' A field containing "ERR" is kept verbatim and later written in place of that
-            ' measure's average, min and max. Its sample counts as 0.
+            ' measure's average, min and max. Its sample is 0, which only a first record takes
+            ' into the average.
             If elementi(indiceDato).Contains("ERR") = False Then
                 varErrore(i) = ""
                 ' CDbl parses with the current culture, so the instrument's '.' is swapped for the
