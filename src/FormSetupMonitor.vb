@@ -181,7 +181,7 @@ Public Class FormSetupMonitor
             ' With nothing read, the dialog starts from the settings that Startup writes when the
             ' file is missing, so that each quantity can be chosen and Apply writes the file again.
             If parametri Is Nothing Then
-                parametri = "5;1;0000;0;0.00;60.00;0;0.0;360.0;0;-40.0;60.0;0;0.0;100.0;0;600.0;1100.0;0;0;2000;0;-20.0;60.0;0;0;3000000;0;0;3000000".Split(";")
+                parametri = (RigaSetupMonitorPredefinita & ";0;0;3000000;0;0;3000000").Split(";")
                 parametriTemporanei = parametri
                 ComboBox1.Text = freqsavedata(2)
                 ComboBox4.Text = freqsavefile(0) & Dizionario.StringaTesto(1569)

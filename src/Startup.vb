@@ -103,7 +103,7 @@ Module Startup
 
         'periodo refresh
         If Not File.Exists(DirectoryIni & "SetupMonitor.txt") Then
-            Dim rigasetup As String = IntestazioneFileMonitor & vbNewLine & "5;1;0000;0;0.00;60.00;0;0.0;360.0;0;-40.0;60.0;0;0.0;100.0;0;600.0;1100.0;0;0;2000;0;-20.0;60.0"
+            Dim rigasetup As String = IntestazioneFileMonitor & vbNewLine & RigaSetupMonitorPredefinita
             File.WriteAllText(DirectoryIni & "SetupMonitor.txt", rigasetup, System.Text.Encoding.ASCII)
         End If
 

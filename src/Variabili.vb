@@ -374,6 +374,8 @@ Module Variabili
 
     ' SetupMonitor.txt: la riga di intestazione contiene "#"
     Public IntestazioneFileMonitor As String = "#HD52.3D-S SETUP MONITOR"
+    ' The settings line that Startup writes when SetupMonitor.txt is missing.
+    Public RigaSetupMonitorPredefinita As String = "5;1;0000;0;0.00;60.00;0;0.0;360.0;0;-40.0;60.0;0;0.0;100.0;0;600.0;1100.0;0;0;2000;0;-20.0;60.0"
     Public freqsavedata() As String = {
         "1 sec", "2 sec", "5 sec", "15 sec", "30 sec",
         "1 min", "2 min", "5 min", "15 min", "30 min", "60 min"}
