@@ -1,4 +1,4 @@
-Imports ATTitudeIndicator
+Imports AttitudeIndicator
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports ZedGraph
