@@ -586,7 +586,7 @@ Partial Public Class MDIParent1
     ''' </summary>
     Private Sub EnableTasti(ByVal stato As Integer)
         Select Case stato
-            Case 1
+            Case STRUMENTO_IN_CONNESSIONE
                 InfoStrumentoToolStripMenuItem.Enabled = False
                 toolStripButton12.Enabled = False
                 ConnectToolStripMenuItem.Enabled = False
@@ -599,7 +599,7 @@ Partial Public Class MDIParent1
                 HelpToolStripButton.Enabled = True
                 ToolStripButton4.Enabled = True
                 ToolStripButton7.Enabled = False
-            Case -1, 0
+            Case -1, STRUMENTO_NON_CONNESSO
                 InfoStrumentoToolStripMenuItem.Enabled = False
                 toolStripButton12.Enabled = True
                 ConnectToolStripMenuItem.Enabled = True
@@ -612,7 +612,7 @@ Partial Public Class MDIParent1
                 HelpToolStripButton.Enabled = True
                 ToolStripButton4.Enabled = True
                 ToolStripButton7.Enabled = False
-            Case 2
+            Case STRUMENTO_CONNESSO
                 toolStripButton12.Enabled = True
                 ConnectToolStripMenuItem.Enabled = True
                 InfoStrumentoToolStripMenuItem.Enabled = True

@@ -135,11 +135,11 @@ Partial Public Class MDIParent1
         ' This runs on every 100 ms tick. The -1 state changes nothing except the buttons enabled
         ' by EnableTasti.
         Select Case statoConnessione
-            Case 0	'STRUMENTO NON CONNESSO
+            Case STRUMENTO_NON_CONNESSO
                 StrumentoNonConnesso()
-            Case 1	'STRUMENTO IN CONNESSIONE
+            Case STRUMENTO_IN_CONNESSIONE
                 StrumentoInConnessione()
-            Case 2	'STRUMENTO CONNESSO
+            Case STRUMENTO_CONNESSO
                 StrumentoConnesso()
             Case -1	'ERRORE DI CONNESSIONE
         End Select
