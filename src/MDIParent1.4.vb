@@ -173,7 +173,6 @@ Partial Public Class MDIParent1
 
         Dim cab As New CabLib.Extract
         cab.ExtractFile(path_ini, DirectoryIni & "Temp")
-        Dim path_file_ini As String = DirectoryIni & "Temp"
     End Sub
 #End Region
 
@@ -212,8 +211,6 @@ Partial Public Class MDIParent1
             ' shows "10". The Integer result is stored into a String.
             chn = Data_.Length - 2
 
-
-            Dim i As Integer = 0
 
             Dim DataRiga_Code() As String
             Dim DataRiga_Code2() As String
@@ -409,7 +406,6 @@ Partial Public Class MDIParent1
                                 Cursor = Cursors.Default
                                 Return
                             Else
-                                Dim fileapr As String = FileNomeReportVisualizza
                                 Dim f As New FormDisegnaGrafico()
 
                                 f.ShowDialog()
@@ -538,7 +534,6 @@ Partial Public Class MDIParent1
                 lv1.Items.Clear()
             End If
         Catch ex As Exception
-            Dim aa As String = ""
             lv1.EndUpdate()
         End Try
 

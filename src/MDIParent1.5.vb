@@ -681,7 +681,6 @@ Partial Public Class MDIParent1
                         Dim nameFile As String = fileName
                         TestoFileMonitor = nameFile
                         If CreaGrafico(FileNomeReportVisualizza, nameFile) Then    '*** crea il grafico
-                            Dim ret As String = FileNomeReportVisualizza
                             Dim LoadGraph As New FormDisegnaGrafico
 
                             LoadGraph.ShowDialog()
