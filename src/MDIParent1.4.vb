@@ -803,8 +803,8 @@ Partial Public Class MDIParent1
                 Next
 
                 Dim Valore As String = sb.ToString.Trim
-                Dim Ricco() As String = Valore.Split(vbCr)
-                Dim colle As String = Ricco(0).Trim.Replace("collection", "")
+                Dim RigheCollezione() As String = Valore.Split(vbCr)
+                Dim colle As String = RigheCollezione(0).Trim.Replace("collection", "")
                 colle = colle.Replace("(", "")
                 colle = colle.Replace(")", "")
                 Dim subcolle() As String = colle.Split(",")
@@ -812,9 +812,9 @@ Partial Public Class MDIParent1
                 ' example, "collection(A, B, C, D, E)" gives "A,D,E".
                 StringaStrumento += subcolle(0).Trim & "," & subcolle(3).Trim & "," & subcolle(4).Trim
 
-                For ic = 1 To Ricco.Length - 1
+                For ic = 1 To RigheCollezione.Length - 1
                     StringaStrumento += ","
-                    Dim SensorIn() As String = Ricco(ic).Split("(")
+                    Dim SensorIn() As String = RigheCollezione(ic).Split("(")
                     If SensorIn(0).Contains("samplemax") = True Or SensorIn(0).Contains("samplemin") = True Then
                         If SensorIn(0).Contains("samplemax") = True Then
                             Dim RicSensM As String = SensorIn(1).Replace(")", "")
