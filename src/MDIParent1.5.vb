@@ -77,9 +77,9 @@ Partial Public Class MDIParent1
     Public Function IsNaturalNumber(strNumber As String) As Boolean
         ' The first pattern allows only digits, and the second needs a non-zero digit. "007"
         ' passes, while "000" and "" fail.
-        Dim onlyNaturalNumbers As New Regex("[^0-9]")
+        Dim notNaturalNumber As New Regex("[^0-9]")
         Dim naturalNumbers As New Regex("0*[1-9][0-9]*")
-        Return Not onlyNaturalNumbers.IsMatch(strNumber) AndAlso naturalNumbers.IsMatch(strNumber)
+        Return Not notNaturalNumber.IsMatch(strNumber) AndAlso naturalNumbers.IsMatch(strNumber)
     End Function
 
     Public Function IsWholeNumber(strNumber As String) As Boolean
@@ -101,9 +101,9 @@ Partial Public Class MDIParent1
         ' Digits with at most one dot and a digit at the end: ".5" and "0" pass, while "5." and
         ' "1.2.3" fail. The third pattern rejects a second dot.
         Dim positivePattern As New Regex("^[.][0-9]+$|[0-9]*[.]*[0-9]+$")
-        Dim hasMinus As New Regex("[0-9]*[.][0-9]*[.][0-9]*")
+        Dim twoDots As New Regex("[0-9]*[.][0-9]*[.][0-9]*")
         Return Not notPositiveNumber.IsMatch(strNumber) AndAlso _
-          positivePattern.IsMatch(strNumber) AndAlso Not hasMinus.IsMatch(strNumber)
+          positivePattern.IsMatch(strNumber) AndAlso Not twoDots.IsMatch(strNumber)
     End Function
 
     Public Function IsNumber(strNumber As String) As Boolean
