@@ -570,7 +570,7 @@ Partial Public Class MDIParent1
     ''' </summary>
     Public Function Wind2minAverage() As Double
         Dim pi As Double = Math.Acos(-1)
-        Dim speed, nstcmp, estcmp, nwndcmp, ewndcmp As Double
+        Dim speed, nstcmp, estcmp As Double
         Dim mxspdlv As Double = 999.0
         Dim mxspd As Double = 0.0
 
@@ -583,7 +583,7 @@ Partial Public Class MDIParent1
             bfrsz = Head_2min
         End If
 
-        Dim nstres, estres, wnddir, invatn, wndave, dirs, aatn As Double
+        Dim nstres, estres, wnddir, wndave, dirs, aatn As Double
 
 
         For I As Integer = 0 To bfrsz - 1 Step 1
@@ -606,9 +606,9 @@ Partial Public Class MDIParent1
             ' angle measured from east. The sine is then the north component and the cosine the
             ' east component. Each is scaled by speed, so calm samples add nothing.
             nstcmp = speed * Math.Sin(2 * pi * ((90.0 - dirs) / 360.0))
-            nwndcmp = speed * Math.Cos(2 * pi * ((90.0 - dirs) / 360.0))
+            estcmp = speed * Math.Cos(2 * pi * ((90.0 - dirs) / 360.0))
             nstres = nstres + nstcmp
-            estres = estres + nwndcmp
+            estres = estres + estcmp
         Next
 
         nstres = nstres / bfrsz
@@ -662,7 +662,7 @@ Partial Public Class MDIParent1
     ''' </summary>
     Public Function Wind10minAverage() As Double
         Dim pi As Double = Math.Acos(-1)
-        Dim speed, nstcmp, estcmp, nwndcmp, ewndcmp As Double
+        Dim speed, nstcmp, estcmp As Double
         Dim mxspdlv As Double = 999.0
         Dim mxspd As Double = 0.0
 
@@ -673,7 +673,7 @@ Partial Public Class MDIParent1
             bfrsz = Head_10min
         End If
 
-        Dim nstres, estres, wnddir, invatn, wndave, dirs, aatn As Double
+        Dim nstres, estres, wnddir, wndave, dirs, aatn As Double
 
 
         For I As Integer = 0 To bfrsz - 1 Step 1
@@ -692,9 +692,9 @@ Partial Public Class MDIParent1
             speed = Buffer_SPEED_10min(I)
             dirs = Buffer_DIR_10min(I)
             nstcmp = speed * Math.Sin(2 * pi * ((90.0 - dirs) / 360.0))
-            nwndcmp = speed * Math.Cos(2 * pi * ((90.0 - dirs) / 360.0))
+            estcmp = speed * Math.Cos(2 * pi * ((90.0 - dirs) / 360.0))
             nstres = nstres + nstcmp
-            estres = estres + nwndcmp
+            estres = estres + estcmp
         Next
 
         nstres = nstres / bfrsz
