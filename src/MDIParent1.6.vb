@@ -788,10 +788,6 @@ Partial Public Class MDIParent1
         ' Gravitational acceleration (m/s²)
         Dim R As Double = 287.0
         ' Dry air gas constant (J/(kg·K))
-        Dim M As Double = 0.0289644
-        ' Molar mass of dry air (kg/mol)
-        Dim L As Double = -0.0065
-        ' Temperature lapse rate (K/m)
 
         ' Convert temperature from Celsius to Kelvin
         Dim T_Kelvin As Double = t + 273.15
@@ -816,8 +812,7 @@ Partial Public Class MDIParent1
         Dim L As Double = -0.0065
         ' Temperature lapse rate (K/m)
 
-        Dim P_station As Double = qfe * Math.Exp((hqnh * g) / (R * (T0 + (L * hqnh / 2))))
-        Return P_station
+        Return qfe * Math.Exp((hqnh * g) / (R * (T0 + (L * hqnh / 2))))
     End Function
 #End Region
 
