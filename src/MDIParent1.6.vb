@@ -9,7 +9,7 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Sends at most the first queued command per call. SM is polled no more often than every 950
-    ''' ms, either in monitor mode or when statoConnessione is 2 and the queue is empty.
+    ''' ms, either in monitor mode or when statoConnessione is STRUMENTO_CONNESSO and the queue is empty.
     ''' </summary>
     Private Sub SpedisciComando()
         ' Nothing new is sent while a reply is pending or arriving, so each reply stays paired
@@ -65,7 +65,7 @@ Partial Public Class MDIParent1
             ListBox_SerCmd.Items.Add("GP")
         End If
 
-        If (statoConnessione = 2) Then
+        If (statoConnessione = STRUMENTO_CONNESSO) Then
 
             If (fg_monitor = False) Then
                 If (ListBox_SerCmd.Items.Count = 0) Then

@@ -323,7 +323,7 @@ Partial Public Class MDIParent1
                     If (sFirmVer.StartsWith("P") = False) Then
                         If Get_FirmVer(sFirmVer) < Get_FirmVer("01.19") Then
                             InfoStrumento.InstrSubModel = "0"
-                            statoConnessione = 2
+                            statoConnessione = STRUMENTO_CONNESSO
                             Call MascheraMonitor()
                         End If
                     End If
@@ -345,13 +345,13 @@ Partial Public Class MDIParent1
                     sFirmVer = InfoStrumento.InstrFirmVer.Replace("V", "").Trim
                     If (sFirmVer.StartsWith("P") = False) Then
                         ' Counterpart of the firmware test in G0. Exactly one of the two places
-                        ' switches statoConnessione to 2 for a given firmware string.
+                        ' switches statoConnessione to STRUMENTO_CONNESSO for a given firmware string.
                         If (Get_FirmVer(sFirmVer) >= Get_FirmVer("01.19")) Then
-                            statoConnessione = 2
+                            statoConnessione = STRUMENTO_CONNESSO
                             Call MascheraMonitor()
                         End If
                     Else
-                        statoConnessione = 2
+                        statoConnessione = STRUMENTO_CONNESSO
                         Call MascheraMonitor()
                     End If
 

@@ -120,8 +120,8 @@ Partial Public Class MDIParent1
     Private Sub ToolsMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
        Handles ToolsMenu.Click
         ' The Tools menu checks this each time it is clicked, so the loader can be started only
-        ' while statoConnessione is 0 or less.
-        If variabili.statoConnessione > 0 Then
+        ' while statoConnessione is STRUMENTO_NON_CONNESSO.
+        If variabili.statoConnessione > STRUMENTO_NON_CONNESSO Then
             ToolStripMenuItem7.Enabled = False
             Exit Sub
         End If
