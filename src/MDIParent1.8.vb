@@ -4,12 +4,12 @@ Imports System.Data.OleDb
 Imports ZedGraph
 Imports NetChartDir
 Imports System.Math
-Imports DundasWinGauge
+Imports Dundas.Gauges.WinControl
 Imports System.Data.Common
 Imports ExpTreeLib
 Imports HD52_3D_S.Base64
 Imports System.Runtime.Serialization.Formatters.Binary
-Imports ATTitudeIndicator
+Imports AttitudeIndicator
 Imports ICSharpCode.SharpZipLib.Zip
 Imports System.Security.Cryptography
 Imports System.Drawing.Drawing2D

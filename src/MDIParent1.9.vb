@@ -9,7 +9,6 @@ Imports System.Text
 
 Imports System.Security.Permissions
 Imports Dundas.Gauges.WinControl
-Imports Dundas.Gauges.WinControl.AnimationSettings
 
 Partial Public Class MDIParent1
     Inherits System.Windows.Forms.Form
