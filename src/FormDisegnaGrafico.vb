@@ -389,22 +389,18 @@ Public Class FormDisegnaGrafico
     Public Sub DisegnaGrafici()
         fg_ini = True
         Dim index As Integer
-        Dim ksh As Color
         Dim tbl As DataTable
 
         Dim pathText As String
-        Dim dsh As DateTime
         Dim newDate As DateTime
         Dim txt1 As String
 
         Dim numLines() As String
 
         Dim dayx As String
-        Dim numRecords As Integer
 
         Dim cell As String
         Dim currentRows() As String
-        Dim numrows As Integer
         Dim gpan As ZedGraph.GraphPane
 
         dataGridView1.Rows.Clear()
@@ -515,7 +511,6 @@ Public Class FormDisegnaGrafico
             gpan.Chart.Fill = New Fill(colorGraph(0), colorGraph(0), 45R)
 
             ''-------------------------------------------------------
-            Dim index1 As Integer
 
             ' Every column after the first three is one variable, so myCurve gets one element per
             ' variable.
@@ -526,7 +521,6 @@ Public Class FormDisegnaGrafico
                 zg1.GraphPane.YAxisList.Clear()
             End If
             Dim yscaleindex As Integer = 0
-            Dim numerrori As Integer = 0
             Dim z As Integer
             For i As Integer = 0 To index - 1
                 ' Grid column i + 3 shows variable i. strNameG, strVarG and strUnitG are indexed
@@ -777,7 +771,6 @@ Public Class FormDisegnaGrafico
             Me.SuspendLayout()
             zg1.SuspendLayout()
             endx = DateTime.Now
-            Dim totalTime As System.TimeSpan = endx.Subtract(start)  'gives the elapsed time
             zg1.ResumeLayout()
             Me.ResumeLayout()
 
@@ -972,8 +965,6 @@ Public Class FormDisegnaGrafico
         ' If no radio button is checked, rdbIndex keeps its previous value.
         Dim asseY As YAxis = zg1.GraphPane.YAxisList(rdbIndex)
 
-        Dim max As Double = asseY.Scale.Max
-        Dim min As Double = asseY.Scale.Min
         delta = 10
         If RadioButton1.Checked Then
             delta = 1
@@ -1005,8 +996,6 @@ Public Class FormDisegnaGrafico
         Next
 
         Dim asseY As YAxis = zg1.GraphPane.YAxisList(rdbIndex)
-        Dim max As Double = asseY.Scale.Max
-        Dim min As Double = asseY.Scale.Min
 
         delta = 10
         If RadioButton1.Checked Then delta = 1
@@ -1033,9 +1022,6 @@ Public Class FormDisegnaGrafico
             End If
         Next
         Dim asseY As YAxis = zg1.GraphPane.YAxisList(rdbIndex)
-
-        Dim max As Double = asseY.Scale.Max
-        Dim min As Double = asseY.Scale.Min
 
         delta = 10
         If RadioButton1.Checked Then
@@ -1067,9 +1053,6 @@ Public Class FormDisegnaGrafico
             End If
         Next
         Dim asseY As YAxis = zg1.GraphPane.YAxisList(rdbIndex)
-
-        Dim max As Double = asseY.Scale.Max
-        Dim min As Double = asseY.Scale.Min
 
         delta = 10
         If RadioButton1.Checked Then delta = 1
