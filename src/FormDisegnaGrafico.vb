@@ -582,14 +582,14 @@ Public Class FormDisegnaGrafico
 
                 Xcounter = 0
                 ' Create the DataSourcePointList and specify the table (DataTable) data source
-                Dim ziaDPL As New DataSourcePointList()
-                ziaDPL.DataSource = table
+                Dim elencoPunti As New DataSourcePointList()
+                elencoPunti.DataSource = table
 
                 ' Assign the field names for the X and Y values
-                ziaDPL.XDataMember = "xValue"
-                ziaDPL.YDataMember = "yValue"
-                ziaDPL.TagDataMember = "tag"
-                ziaDPL.ZDataMember = Nothing
+                elencoPunti.XDataMember = "xValue"
+                elencoPunti.YDataMember = "yValue"
+                elencoPunti.TagDataMember = "tag"
+                elencoPunti.ZDataMember = Nothing
 
                 ' The text before "=" is the grid column name of variable i. It must match a
                 ' column in the bound table.
@@ -597,7 +597,7 @@ Public Class FormDisegnaGrafico
                 Dim nameVar1 As String = splitStr(0).Trim
                 'Cambio "Err" in "ERR"
                 Dim cnt As Integer = 0
-                For j = 0 To ziaDPL.Count - 1
+                For j = 0 To elencoPunti.Count - 1
                     ' Both spellings become "ERR" because the Contains checks below are
                     ' case-sensitive.
                     dataGridView1.Item(nameVar1, j).Value = dataGridView1.Item(nameVar1, j).Value.ToString.Replace("Err", "ERR")
@@ -606,7 +606,7 @@ Public Class FormDisegnaGrafico
 
                 cmb(i).Enabled = False
                 cmb(i).Items.Clear()
-                For j = 0 To ziaDPL.Count - 1
+                For j = 0 To elencoPunti.Count - 1
                     If Not dataGridView1.Item(nameVar1, j).Value.ToString.Contains("ERR") Then
                         'Nessun errore
                         fg_err = True
@@ -641,7 +641,7 @@ Public Class FormDisegnaGrafico
                 ' per pass, so the curve index, the axis index and the variable index are always
                 ' equal. Btn_Click, Ridisegnagraph and the scale buttons all index CurveList,
                 ' YAxisList and the control arrays with that one number.
-                myCurve(i) = zg1.GraphPane.AddCurve("", ziaDPL, colorName(i), SymbolType.None)
+                myCurve(i) = zg1.GraphPane.AddCurve("", elencoPunti, colorName(i), SymbolType.None)
                 myCurve(i).Line.IsVisible = True
                 myCurve(i).YAxisIndex = yscaleindex
 
@@ -882,13 +882,13 @@ Public Class FormDisegnaGrafico
 
                 '**************************************************************
                 Dim i1 As Integer
-                Dim varArray As String
+                Dim titolo As String
                 For i1 = 0 To dataGridView1.ColumnCount - 1
-                    varArray = dataGridView1.Columns(i1).HeaderText
+                    titolo = dataGridView1.Columns(i1).HeaderText
                     ' Header line breaks become spaces so each title stays on one cell line.
-                    varArray = varArray.Replace(vbCr, " ")
-                    varArray = varArray.Replace(vbLf, " ")
-                    .Cells(2, i1 + 3).Value = varArray
+                    titolo = titolo.Replace(vbCr, " ")
+                    titolo = titolo.Replace(vbLf, " ")
+                    .Cells(2, i1 + 3).Value = titolo
                     .Cells(2, i1 + 3).EntireRow.Font.Bold = True
 
                 Next
