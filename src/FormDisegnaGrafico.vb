@@ -554,12 +554,12 @@ Public Class FormDisegnaGrafico
                     ' sit between fields. The year gets 2000 added.
                     dayx = dataGridView1(2, j).Value.ToString.Trim
 
-                    Dim anno As Integer = CInt(Convert.ToInt64(dayx.Substring(0, 2)) + 2000.0R)
-                    Dim mese As Integer = CInt(Convert.ToInt64(dayx.Substring(3, 2)))
-                    Dim giorno As Integer = CInt(Convert.ToInt64(dayx.Substring(6, 2)))
-                    Dim ore As Integer = CInt(Convert.ToInt64(dayx.Substring(9, 2)))
-                    Dim minuti As Integer = CInt(Convert.ToInt64(dayx.Substring(12, 2)))
-                    Dim secondi As Integer = CInt(Convert.ToInt64(dayx.Substring(15, 2)))
+                    Dim anno As Integer = Convert.ToInt32(dayx.Substring(0, 2)) + 2000
+                    Dim mese As Integer = Convert.ToInt32(dayx.Substring(3, 2))
+                    Dim giorno As Integer = Convert.ToInt32(dayx.Substring(6, 2))
+                    Dim ore As Integer = Convert.ToInt32(dayx.Substring(9, 2))
+                    Dim minuti As Integer = Convert.ToInt32(dayx.Substring(12, 2))
+                    Dim secondi As Integer = Convert.ToInt32(dayx.Substring(15, 2))
 
                     newDate = New DateTime(anno, mese, giorno, ore, minuti, secondi)
                     Dim dataX As Double
@@ -570,11 +570,11 @@ Public Class FormDisegnaGrafico
                     ' The X range comes from the first and last rows, so the rows must be in time
                     ' order for the whole series to fall inside it.
                     If j = 0 Then
-                        minimo = CDbl(dataX)
+                        minimo = dataX
                     End If
 
                     If j = tbl.Rows.Count - 1 Then
-                        maximo = CDbl(dataX)
+                        maximo = dataX
                     End If
 
                     table.Rows.Add(dataX, tbl.Rows(j)(i + 3), txt1)
