@@ -919,9 +919,7 @@ Public Class FormDisegnaGrafico
             If IsComObject(xlApp) Then ReleaseComObject(xlApp)
             xlApp = Nothing
 
-            Dim Msg5 As String
-            Msg5 = StringaTesto(1297) & "'" & filenameExcel & "'"
-            MessageBox.Show(Msg5, "HD52.3D-S", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(StringaTesto(1297) & "'" & filenameExcel & "'", "HD52.3D-S", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "HD52.3D-S", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
