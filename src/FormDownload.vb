@@ -220,7 +220,7 @@ Public Class FormDownload
         Dim remoteUpdateFile As String = RemotePath
         Dim myWebclient As New Net.WebClient
         Dim nome As String
-        Dim aggi1, aggi2 As String, det1(), det2() As String
+        Dim updateText1, updateText2 As String, det1(), det2() As String
 
         Try                     'VERIFICA AGGIORNAMENTO FILE
 
@@ -243,17 +243,17 @@ Public Class FormDownload
                 nome = Dir()
             Loop
 
-            aggi1 = myWebclient.DownloadString(remoteUpdateFile + UpdateFileName)
-            aggi1 = Replace(aggi1, vbLf, "")
-            det1 = Split(aggi1, vbCr)
-            aggi1 = ""
+            updateText1 = myWebclient.DownloadString(remoteUpdateFile + UpdateFileName)
+            updateText1 = Replace(updateText1, vbLf, "")
+            det1 = Split(updateText1, vbCr)
+            updateText1 = ""
             For Each det In det1
                 If InStr(det, "'") <> 0 Then   ' Remove comments
                     det = Strings.Left(det, InStr(det, "'") - 1)
                 End If
                 If det.Trim() <> "" Then
-                    If aggi1 <> "" Then aggi1 = aggi1 & vbCr
-                    aggi1 = aggi1 & det.Trim()
+                    If updateText1 <> "" Then updateText1 = updateText1 & vbCr
+                    updateText1 = updateText1 & det.Trim()
                 End If
             Next
         Catch exc As Exception
@@ -273,21 +273,21 @@ Public Class FormDownload
             Loop
 
             'recover latest file - verifica l'aggiornamento  software HD52.3D-S
-            aggi2 = myWebclient.DownloadString(remoteUpdateFile + UpdateFileName)
+            updateText2 = myWebclient.DownloadString(remoteUpdateFile + UpdateFileName)
 
-            aggi2 = Replace(aggi2, Chr(10), "")
-            det2 = Split(aggi2, Chr(13))
-            aggi2 = ""
+            updateText2 = Replace(updateText2, Chr(10), "")
+            det2 = Split(updateText2, Chr(13))
+            updateText2 = ""
             For Each det In det2
                 If InStr(det, "'") <> 0 Then   ' Remove comments
                     det = Strings.Left(det, InStr(det, "'") - 1)
                 End If
                 If det.Trim() <> "" Then
-                    If aggi2 <> "" Then aggi2 = aggi2 & vbCr
-                    aggi2 = aggi2 & det.Trim()
+                    If updateText2 <> "" Then updateText2 = updateText2 & vbCr
+                    updateText2 = updateText2 & det.Trim()
                 End If
             Next
-            det2 = Split(aggi2, Chr(13))
+            det2 = Split(updateText2, Chr(13))
             ' Compare versions
 
             Dim deta = Split(det2(0), ";")  'legge la prima riga del file MyUpdate.dat che contiene il nome del file zip aggiornamento della HD52.3D-S e la versione
@@ -310,16 +310,16 @@ Public Class FormDownload
                         ' Name to download
                         Dim upDateName = Application.StartupPath & "\Update\" & det1(0).Trim()
                         ' Check esistenza file
-                        Dim nucExist = IO.File.Exists(upDateName)
+                        Dim fileExists = IO.File.Exists(upDateName)
                         If det1.Length = 1 Then
                             addFile = True
-                            deleteFile = nucExist
+                            deleteFile = fileExists
                         ElseIf det1(1).Trim() = "delete" Then
-                            deleteFile = nucExist
+                            deleteFile = fileExists
                         ElseIf det1(1).Trim() = "?" Then
-                            addFile = Not nucExist
+                            addFile = Not fileExists
                         Else
-                            If nucExist Then
+                            If fileExists Then
                                 Dim realVer As FileVersionInfo
 
                                 realVer = FileVersionInfo.GetVersionInfo(upDateName)
