@@ -422,8 +422,8 @@ Partial Public Class MDIParent1
                             ' Double.TryParse and CType read with the current culture. The point
                             ' from the instrument is replaced with SeparatoreDecimale first, so
                             ' "12.5" becomes "12,5" when SeparatoreDecimale is ",".
-                            For xxx As Integer = 0 To campi.Length - 1
-                                If (campi(xxx).Contains(".")) Then campi(xxx) = campi(xxx).Replace(".", SeparatoreDecimale)
+                            For i As Integer = 0 To campi.Length - 1
+                                If (campi(i).Contains(".")) Then campi(i) = campi(i).Replace(".", SeparatoreDecimale)
                             Next
                         End If
 
@@ -582,14 +582,14 @@ Partial Public Class MDIParent1
                         Me.Label26.Text = newDataMonitor
 
                         ' WIND SPEED
-                        Dim sep As String = ""
+                        Dim errore As String = ""
                         Dim valore As Double = 0
                         Dim unita As String = ""
 
                         Dim dec As Integer = 0
 
                         valore = WS
-                        sep = WS_E
+                        errore = WS_E
                         unita = strWindSpeed
 
                         GaugeContainer1.Labels("Label5").Text = unita & " (" & umW & ")"
@@ -610,7 +610,7 @@ Partial Public Class MDIParent1
                             ' A valid speed shows both the speed and the direction statistics
                             ' indicators. An error shows the error labels for speed only and
                             ' leaves the direction ones as they were.
-                            If sep = "" Then
+                            If errore = "" Then
 
                                 GaugeContainer1.NumericIndicators("WindSpeed").Visible = True
 
@@ -690,7 +690,7 @@ Partial Public Class MDIParent1
                             If WS > wind_max Then wind_max = WS
                             AddData(WS)
                             GaugeContainer1.NumericIndicators("WindSpeed").Decimals = dec
-                            GaugeContainer1.Labels("Label2").Text = sep
+                            GaugeContainer1.Labels("Label2").Text = errore
                             GaugeContainer1.NumericIndicators("WindSpeed").Value = valore
                             ' The radio buttons pick the source for min, max and average.
                             ' Instantaneous mode uses the running min/max with the current reading
@@ -698,44 +698,44 @@ Partial Public Class MDIParent1
                             ' checked, the indicators keep their old values.
                             If RadioButton_INS.Checked Then
                                 GaugeContainer1.NumericIndicators("wind_min").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_min").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_min").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_min").Value = wind_min
                                 GaugeContainer1.NumericIndicators("wind_max").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_max").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_max").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_max").Value = wind_max
                                 GaugeContainer1.NumericIndicators("wind_avg").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_avg").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_avg").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_avg").Value = WS
                             End If
 
                             If RadioButton_AVG2.Checked Then
                                 GaugeContainer1.NumericIndicators("wind_min").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_min").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_min").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_min").Value = Buffer_2min_MIN()
                                 GaugeContainer1.NumericIndicators("wind_max").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_max").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_max").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_max").Value = Buffer_2min_MAX()
                                 GaugeContainer1.NumericIndicators("wind_avg").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_avg").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_avg").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_avg").Value = Buffer_2min_AVG()
 
                             End If
 
                             If RadioButton_AVG10.Checked Then
                                 GaugeContainer1.NumericIndicators("wind_min").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_min").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_min").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_min").Value = Buffer_10min_MIN()
                                 GaugeContainer1.NumericIndicators("wind_max").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_max").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_max").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_max").Value = Buffer_10min_MAX()
                                 GaugeContainer1.NumericIndicators("wind_avg").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_wind_avg").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_wind_avg").Text = errore
                                 GaugeContainer1.NumericIndicators("wind_avg").Value = Buffer_10min_AVG()
                             End If
 
                             ' WIND DIRECTION
                             valore = WD
-                            sep = WD_E
+                            errore = WD_E
                             unita = strWindAzimuth
 
 
@@ -752,7 +752,7 @@ Partial Public Class MDIParent1
 
                             GaugeContainer1.Labels("Label1").Text = unita
 
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer1.NumericIndicators("NumericIndicator1").Visible = True
                                 GaugeContainer1.Labels("Label3").Visible = False
 
@@ -806,7 +806,7 @@ Partial Public Class MDIParent1
 
 
                             GaugeContainer1.NumericIndicators("NumericIndicator1").Decimals = dec
-                            GaugeContainer1.Labels("Label3").Text = sep
+                            GaugeContainer1.Labels("Label3").Text = errore
                             GaugeContainer1.NumericIndicators("NumericIndicator1").Value = valore
 
                             ' GRAFICO DELLA DIREZIONE AVG_2min E AVG_10min
@@ -829,37 +829,37 @@ Partial Public Class MDIParent1
                             ' modes; only the 10-minute mode uses Wind10minAverage.
                             If RadioButton_INS.Checked Then
                                 GaugeContainer1.NumericIndicators("dir_min").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_min").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_min").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_min").Value = wind_dir_min
                                 GaugeContainer1.NumericIndicators("dir_max").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_max").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_max").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_max").Value = wind_dir_max
                                 GaugeContainer1.NumericIndicators("dir_avg").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_avg").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_avg").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_avg").Value = Wind2minAverage()
                             End If
 
                             If RadioButton_AVG2.Checked Then
                                 GaugeContainer1.NumericIndicators("dir_min").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_min").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_min").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_min").Value = Buffer_DIR_2min_MIN()
                                 GaugeContainer1.NumericIndicators("dir_max").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_max").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_max").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_max").Value = Buffer_DIR_2min_MAX()
                                 GaugeContainer1.NumericIndicators("dir_avg").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_avg").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_avg").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_avg").Value = Wind2minAverage()
                             End If
 
                             If RadioButton_AVG10.Checked Then
                                 GaugeContainer1.NumericIndicators("dir_min").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_min").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_min").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_min").Value = Buffer_DIR_10min_MIN()
                                 GaugeContainer1.NumericIndicators("dir_max").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_max").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_max").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_max").Value = Buffer_DIR_10min_MAX()
                                 GaugeContainer1.NumericIndicators("dir_avg").Decimals = dec
-                                GaugeContainer1.Labels("Label_ERR_dir_avg").Text = sep
+                                GaugeContainer1.Labels("Label_ERR_dir_avg").Text = errore
                                 GaugeContainer1.NumericIndicators("dir_avg").Value = Wind10minAverage()
                             End If
 
@@ -892,7 +892,7 @@ Partial Public Class MDIParent1
                             Me.Label21.Enabled = True
 
                             valore = WT
-                            sep = WT_E
+                            errore = WT_E
                             unita = strT
                             ' db_T takes the temperature after the test override but before any °F
                             ' conversion, so Calc_qfe gets the received unit. For codes that show
@@ -900,7 +900,7 @@ Partial Public Class MDIParent1
                             ' 0.
                             db_T = WT
 
-                            If sep = "" Then
+                            If errore = "" Then
 
                                 GaugeContainer2.NumericIndicators("Indicator2").Visible = True
 
@@ -933,18 +933,18 @@ Partial Public Class MDIParent1
                             ' decimali
 
                             GaugeContainer2.NumericIndicators("Indicator2").Decimals = dec
-                            GaugeContainer2.Labels("Label1").Text = sep
+                            GaugeContainer2.Labels("Label1").Text = errore
                             GaugeContainer2.NumericIndicators("Indicator2").Value = valore
 
                             ' RELATIVE HYMIDITY 
                             valore = RH
-                            sep = RH_E
+                            errore = RH_E
                             unita = strRH
 
                             ' Humidity is shown in % with one decimal and no conversion.
                             Label22.Text = unita & " (" & "%" & ")"
 
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer3.NumericIndicators("Indicator3").Visible = True
 
                                 GaugeContainer3.Labels("Label1").Visible = False
@@ -957,17 +957,17 @@ Partial Public Class MDIParent1
 
 
                             GaugeContainer3.NumericIndicators("Indicator3").Decimals = dec
-                            GaugeContainer3.Labels("Label1").Text = sep
+                            GaugeContainer3.Labels("Label1").Text = errore
                             GaugeContainer3.NumericIndicators("Indicator3").Value = valore
 
                             ' TEMPERATURE
                             valore = DP
-                            sep = DP_E
+                            errore = DP_E
                             unita = strDP
 
                             Label23.Text = unita & " (" & umT & ")"
 
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer4.NumericIndicators("Indicator4").Visible = True
 
                                 GaugeContainer4.Labels("Label1").Visible = False
@@ -999,7 +999,7 @@ Partial Public Class MDIParent1
                             ' decimali
 
                             GaugeContainer4.NumericIndicators("Indicator4").Decimals = dec
-                            GaugeContainer4.Labels("Label1").Text = sep
+                            GaugeContainer4.Labels("Label1").Text = errore
                             GaugeContainer4.NumericIndicators("Indicator4").Value = valore
 
                         End If
@@ -1023,11 +1023,11 @@ Partial Public Class MDIParent1
                             Then
                             ' strumenti che hanno la PRESSURE
                             valore = AP
-                            sep = AP_E
+                            errore = AP_E
                             unita = strAtmPressure
 
                             Label24.Text = unita & " (" & umP & ")"
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer5.NumericIndicators("Indicator5").Visible = True
 
                                 GaugeContainer5.Labels("Label1").Visible = False
@@ -1117,16 +1117,16 @@ Partial Public Class MDIParent1
                             ' decimali
 
                             GaugeContainer5.NumericIndicators("Indicator5").Decimals = dec
-                            GaugeContainer5.Labels("Label1").Text = sep
+                            GaugeContainer5.Labels("Label1").Text = errore
                             GaugeContainer5.NumericIndicators("Indicator5").Value = valore
 
                             GaugeContainer1.NumericIndicators("QNH").Decimals = dec
                             GaugeContainer1.NumericIndicators("QNH").Value = qnh_val
-                            GaugeContainer1.Labels("Label_ERR_QNH").Text = sep
+                            GaugeContainer1.Labels("Label_ERR_QNH").Text = errore
 
                             GaugeContainer1.NumericIndicators("QFE").Decimals = dec
                             GaugeContainer1.NumericIndicators("QFE").Value = qfe_val
-                            GaugeContainer1.Labels("Label_ERR_QFE").Text = sep
+                            GaugeContainer1.Labels("Label_ERR_QFE").Text = errore
 
                         End If
 
@@ -1144,11 +1144,11 @@ Partial Public Class MDIParent1
                             Then
                             ' strumenti che hanno la radiazione solare
                             valore = SR
-                            sep = SR_E
+                            errore = SR_E
                             unita = strPyranometer
 
                             Label25.Text = unita & " (" & "W/m²" & ")"
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer6.NumericIndicators("Indicator6").Visible = True
 
                                 GaugeContainer6.Labels("Label1").Visible = False
@@ -1161,7 +1161,7 @@ Partial Public Class MDIParent1
                             dec = 0
 
                             GaugeContainer6.NumericIndicators("Indicator6").Decimals = dec
-                            GaugeContainer6.Labels("Label1").Text = sep
+                            GaugeContainer6.Labels("Label1").Text = errore
                             GaugeContainer6.NumericIndicators("Indicator6").Value = valore
 
                         End If
@@ -1192,11 +1192,11 @@ Partial Public Class MDIParent1
                             ' when inches are selected (25.4 mm gives 1.0 in). The converted value
                             ' goes into the record without rounding.
                             valore = tot_rain
-                            sep = tot_rain_E
+                            errore = tot_rain_E
                             unita = strTotalRainFall
 
                             Label15.Text = unita & " (" & umTotalRainFall & ")"
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer7.NumericIndicators("Indicator7").Visible = True
 
                                 GaugeContainer7.Labels("Label1").Visible = False
@@ -1210,7 +1210,7 @@ Partial Public Class MDIParent1
                             dec = 3
 
                             GaugeContainer7.NumericIndicators("Indicator7").Decimals = dec
-                            GaugeContainer7.Labels("Label1").Text = sep
+                            GaugeContainer7.Labels("Label1").Text = errore
                             GaugeContainer7.NumericIndicators("Indicator7").Value = valore
 
                         End If
@@ -1240,11 +1240,11 @@ Partial Public Class MDIParent1
                             ' Both are set from the same unit code in the GP and RGUR cases, so
                             ' the two always change together.
                             valore = rain_rate
-                            sep = rain_rate_E
+                            errore = rain_rate_E
                             unita = strRainRate
 
                             Label16.Text = unita & " (" & umRainRate & ")"
-                            If sep = "" Then
+                            If errore = "" Then
                                 GaugeContainer8.NumericIndicators("Indicator8").Visible = True
 
                                 GaugeContainer8.Labels("Label1").Visible = False
@@ -1256,29 +1256,29 @@ Partial Public Class MDIParent1
                             dec = 1
 
                             GaugeContainer8.NumericIndicators("Indicator8").Decimals = dec
-                            GaugeContainer8.Labels("Label1").Text = sep
+                            GaugeContainer8.Labels("Label1").Text = errore
                             GaugeContainer8.NumericIndicators("Indicator8").Value = valore
 
                         End If
 
                         ' Roll
                         valore = Roll
-                        sep = Roll_E
+                        errore = Roll_E
                         unita = strWindSpeed_AVG
 
                         ' Pitch
                         valore = Pitch
-                        sep = Pitch_E
+                        errore = Pitch_E
                         unita = strWindAzimuth_AVG
 
                         ' AH
                         valore = wS_avg
-                        sep = wS_avg_E
+                        errore = wS_avg_E
                         unita = strAH
 
                         ' WINDW
                         valore = ws_wrap
-                        sep = ws_wrap_E
+                        errore = ws_wrap_E
                         unita = strWindWrapAround
 
                         ' All eight gauge containers are redrawn once, after every value of the
