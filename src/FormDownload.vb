@@ -37,9 +37,9 @@ Public Class FormDownload
         Else
             Label4.Text = StringaTesto(1206)
             If LocalFile.Contains(".zip") Then
-                zip.Unzip(LocalFile, Application.StartupPath.ToString + "\Update")
-                File.Copy(Application.StartupPath.ToString + "\Update\AutoUpdateSW.exe", Application.StartupPath.ToString + "\AutoUpdateSW.exe", True)
-                System.Diagnostics.Process.Start(Application.StartupPath.ToString + "\AutoUpdateSW.exe", Command())
+                zip.Unzip(LocalFile, Application.StartupPath + "\Update")
+                File.Copy(Application.StartupPath + "\Update\AutoUpdateSW.exe", Application.StartupPath + "\AutoUpdateSW.exe", True)
+                System.Diagnostics.Process.Start(Application.StartupPath + "\AutoUpdateSW.exe", Command())
                 fg_Abort = True
                 Close()
             End If
