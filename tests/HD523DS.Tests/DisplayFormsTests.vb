@@ -1,4 +1,4 @@
-' Step 2: the forms that draw through the third-party stand-ins, and the help viewer.
+' The forms that draw through the third-party stand-ins, and the help viewer.
 <Collection("Globals")>
 Public Class DisplayFormsTests
 

@@ -1,8 +1,8 @@
 Imports System.Data
 Imports System.Globalization
 
-' The graph viewer (issue 6: CreaGrafico and FormDisegnaGrafico) and its print, line width and
-' colours (issue 8, job 11), on a small .d32 made in the test as the monitor recorder writes it.
+' The graph viewer (CreaGrafico and FormDisegnaGrafico) and its print, line width and colours,
+' on a small .d32 made in the test as the monitor recorder writes it.
 <Collection("Globals")>
 Public Class GraphViewerTests
 
@@ -92,7 +92,7 @@ Public Class GraphViewerTests
         Assert.True(visto, "graph viewer shown")
     End Sub
 
-    ' Issue 6's Done: the file opens from the main window into the graph and the table; the
+    ' The file opens from the main window into the graph and the table; the
     ' variables can be hidden, shown and rescaled; the error row is listed and selectable.
     <Fact>
     Public Sub GraphViewer_OpensFromTheMainWindow_WithCurvesTableAndErrorRow()
@@ -155,7 +155,7 @@ Public Class GraphViewerTests
                    End Sub)
     End Sub
 
-    ' Job 11: print (the print dialog, the centring question, the preview of the table in pages),
+    ' Print (the print dialog, the centring question, the preview of the table in pages),
     ' line width, curve, background and grid colours; the colours are kept for the next opening.
     ' Mono prints through a print server (CUPS) and has none here: the print server stand-in
     ' (stubs/printserver) gives it one printer with A4 pages.

@@ -1,4 +1,4 @@
-' Step 8: the jobs of the main window that need no instrument data (the data folder, opening and
+' The jobs of the main window that need no instrument data (the data folder, opening and
 ' deleting files, the Tools and Help dialogs, the languages, the View toggles and Exit), run
 ' through the main window as a user runs them.
 <Collection("Globals")>
@@ -80,7 +80,7 @@ Public Class MainWindowJobsTests
         Return percorso
     End Function
 
-    ' Job 1, with ListViewColumnSorter: the tree takes the data folder, the list shows folders then
+    ' Browsing, with ListViewColumnSorter: the tree takes the data folder, the list shows folders then
     ' files with size, type and date, a column sorts by its text ignoring case both ways, and a .d32
     ' fills the preview.
     <Fact>
@@ -135,7 +135,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 2: Open sends a .d32 to the graph viewer and a .rpt to the report view. Any other file
+    ' Open sends a .d32 to the graph viewer and a .rpt to the report view. Any other file
     ' goes to Process.Start, which under Mono 6.8 opens no document (Win32Exception "Access denied",
     ' mono/mono#17204, even with xdg-open present); the handler swallows it, so nothing opens.
     <Fact>
@@ -172,7 +172,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 2, Delete: the question names what goes; No keeps it, Yes removes a file, a folder with
+    ' Delete: the question names what goes; No keeps it, Yes removes a file, a folder with
     ' what it holds, every selected file, or every selected folder and file.
     <Fact>
     Public Sub Delete_AsksFirst_ThenRemovesTheFileTheFolderOrEverySelectedFile()
@@ -212,7 +212,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 7, Serial settings, and [5/9]: the dialog writes LastCOM.txt in the form the main window
+    ' Serial settings: the dialog writes LastCOM.txt in the form the main window
     ' reads, so the status bar shows the chosen port and the next Connect opens it; connected, the
     ' instrument info shows what the instrument told.
     <Fact>
@@ -251,7 +251,7 @@ Public Class MainWindowJobsTests
         End Using
     End Sub
 
-    ' Job 7, Working folder, and [5/9]: the dialog writes DirUser.txt in the form Startup reads, the
+    ' Working folder: the dialog writes DirUser.txt in the form Startup reads, the
     ' tree moves to the folder, and the next start keeps it (Startup resets DirUser.txt to its
     ' default when it cannot find the folder).
     <Fact>
@@ -286,7 +286,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 7, About and Licence: the About box is the splash screen with its close button; the
+    ' About and Licence: the About box is the splash screen with its close button; the
     ' licence is the Italian text in Italian and the English one in any other language.
     <Fact>
     Public Sub AboutAndLicence()
@@ -316,7 +316,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 8: each language item, in the Tools menu and in the toolbar's flag menu, switches the texts
+    ' Each language item, in the Tools menu and in the toolbar's flag menu, switches the texts
     ' of the main window at once and writes Language.txt, which the next start reads.
     <Fact>
     Public Sub Language_EachItemSwitchesTheTexts_AndTheNextStartUsesIt()
@@ -350,7 +350,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 10: the View items hide and show the toolbar, the status bar and the tree, and they stay
+    ' The View items hide and show the toolbar, the status bar and the tree, and they stay
     ' so while the disconnected window refreshes itself every tick.
     <Fact>
     Public Sub ViewToggles_HideAndShowToolbarStatusBarAndTree()
@@ -378,7 +378,7 @@ Public Class MainWindowJobsTests
                    End Sub)
     End Sub
 
-    ' Job 10, Exit: View.txt keeps the list's view for the next start and the temporary files of
+    ' Exit: View.txt keeps the list's view for the next start and the temporary files of
     ' the configuration folder go; the rest stays. (Exit closes every open form of the process.)
     <Fact>
     Public Sub Exit_WritesViewTxt_AndRemovesTheTemporaryFiles()

@@ -31,7 +31,7 @@ Public Class MonitorJobsTests
         Return Double.Parse(campo.Trim, CultureInfo.InvariantCulture)
     End Function
 
-    ' Job 3: Tools / Setup monitor lists the quantities of the connected model; a quantity's scale
+    ' Tools / Setup monitor lists the quantities of the connected model; a quantity's scale
     ' and the record interval edited there are written by Apply into SetupMonitor.txt.
     <Fact>
     Public Sub MonitorSetup_ListsTheModelsQuantities_ApplyWritesSetupMonitor()
@@ -100,7 +100,7 @@ Public Class MonitorJobsTests
         End Using
     End Sub
 
-    ' Job 4: Monitor from the setup dialog, recording every second from now: one window per
+    ' Monitor from the setup dialog, recording every second from now: one window per
     ' quantity of the model, fed by the SM records, a .d32 file whose MIN/MAX columns bracket their
     ' AVG, a stop that asks first, and the file opened by the graph viewer.
     <Fact>
@@ -244,7 +244,7 @@ Public Class MonitorJobsTests
                    End Sub)
     End Sub
 
-    ' Job 9: the attitude window of an HD51 with compass follows roll (field 6), pitch (field 7) and
+    ' The attitude window of an HD51 with compass follows roll (field 6), pitch (field 7) and
     ' compass (field 10) of the SM records, as the stand-in logs them.
     <Fact>
     Public Sub Attitude_FollowsRollPitchAndCompassOfTheSMRecords()

@@ -1,4 +1,4 @@
-' Step 7: the whole program, started as its users start it, with the instrument stand-in.
+' The whole program, started as its users start it, with the instrument stand-in.
 <Collection("Globals")>
 Public Class ProgramTests
 

@@ -1,4 +1,4 @@
-' Issue 8, jobs 5 and 6, with the instrument stand-in: the setup window beyond reading and sending
+' With the instrument stand-in: the setup window beyond reading and sending
 ' (save and load of the configuration file, its pages, reset of the wind statistics, test
 ' overrides, altitudes and decimals), and the live readings (statistics modes, direction sectors,
 ' zoom, serial command panel).

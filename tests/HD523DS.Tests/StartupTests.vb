@@ -1,4 +1,4 @@
-' Step 1: start-up configuration, texts and the code tables of moduleCoverti.
+' Start-up configuration, texts and the code tables of moduleCoverti.
 <Collection("Globals")>
 Public Class StartupTests
 
