@@ -1,6 +1,5 @@
 Imports System.Math
-Imports DundasWinGauge
-Imports DundasWinGauge.RadialGauge
+Imports Dundas.Gauges.WinControl
 Imports ZedGraph
 Imports ICSharpCode.SharpZipLib.Zip
 Imports CrystalDecisions.CrystalReports.Engine
