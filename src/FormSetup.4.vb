@@ -18,7 +18,7 @@ Partial Public Class FormSetup
     Private Function Get_FirmVer(Version As String) As String
         Dim MemoString() As String = Split(Version, ".")
 
-        Return CStr(String.Format("{0:00}{1:00}", Int(MemoString(0)), Int(MemoString(1))))
+        Return String.Format("{0:00}{1:00}", Int(MemoString(0)), Int(MemoString(1)))
     End Function
 
 

@@ -300,7 +300,7 @@ Partial Public Class FormSetup
         campiConfSalv(21) = ComboBox24.SelectedIndex.ToString
         campiConfSalv(22) = ComboBox25.SelectedIndex.ToString
 
-        campiConfSalv(23) = ComboBox26.Text.ToString
+        campiConfSalv(23) = ComboBox26.Text
 
         ' HD51 stores a 1-based index from ComboBox30. Other models map ComboBox27 index 0–3 to
         ' "3"–"6".
