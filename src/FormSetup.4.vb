@@ -716,7 +716,6 @@ Partial Public Class FormSetup
 
     End Sub
     Private Sub Set_SetupStrumento()
-        Dim OnlyA As String = ""
 
     End Sub
 

@@ -509,7 +509,6 @@ Partial Public Class FormSetup
         Dim caricamento As Boolean = False
 
 
-        Dim fileInfo1 As IO.FileInfo = New IO.FileInfo(path)
         Dim str As String = System.IO.File.ReadAllText(path)
         ' CRLF is folded to CR before splitting on CR. A file with LF-only line ends therefore
         ' comes through as one line.
