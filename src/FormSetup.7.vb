@@ -33,7 +33,7 @@ Partial Public Class FormSetup
         If campiRx.Length <> 28 Then Return False
 
         Dim i As Integer
-        Dim AppS As String
+        Dim bitMap_RS485 As String
 
         'pannello Info strumento
         TextBox1.Text = campiRx(0)
@@ -338,24 +338,24 @@ Partial Public Class FormSetup
                 ComboBox7.Text = baud_RS485(4)
         End Select
 
-        Dim v_169() As Char = campi_letti(12).ToCharArray
-        AppS = campi_letti(12)
+        Dim aBitMap() As Char = campi_letti(12).ToCharArray
+        bitMap_RS485 = campi_letti(12)
 
         ' Field 12 is padded with "X" up to 12 characters, and "X" is shown as "---". For example,
         ' "012" becomes "012XXXXXXXXX". Only characters 0 to 10 are read, one per combo box from
         ' ComboBox8 to ComboBox18. A longer string is kept as is, and its extra characters are
         ' ignored.
-        If v_169.Length < 12 Then For i = v_169.Length To 11 : AppS = AppS & "X" : Next
+        If aBitMap.Length < 12 Then For i = aBitMap.Length To 11 : bitMap_RS485 = bitMap_RS485 & "X" : Next
 
         ' HD51 models accept the codes 5, S and G but not 6. All other models accept 6 but not 5,
         ' S or G. A character that is not listed for the model leaves that combo box unchanged.
         If InfoStrumento.InstrModel.StartsWith("HD51") Then
             'tranne per la mat32 che a quanto pare o le versioni nuove non la supportano
-            v_169 = AppS.ToCharArray
+            aBitMap = bitMap_RS485.ToCharArray
 
             ' Each received character selects the text for one channel combo box. The same code
             ' maps to the same text entry in every channel.
-            Select Case v_169(0)
+            Select Case aBitMap(0)
                 Case "X"c : ComboBox8.Text = "---"
                 Case "0"c : ComboBox8.Text = StringaTesto(1511)
                 Case "1"c : ComboBox8.Text = StringaTesto(1512)
@@ -370,7 +370,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox8.Text = StringaTesto(1657)
                 Case "G"c : ComboBox8.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(1)
+            Select Case aBitMap(1)
                 Case "X"c : ComboBox9.Text = "---"
                 Case "0"c : ComboBox9.Text = StringaTesto(1511)
                 Case "1"c : ComboBox9.Text = StringaTesto(1512)
@@ -385,7 +385,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox9.Text = StringaTesto(1657)
                 Case "G"c : ComboBox9.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(2)
+            Select Case aBitMap(2)
                 Case "X"c : ComboBox10.Text = "---"
                 Case "0"c : ComboBox10.Text = StringaTesto(1511)
                 Case "1"c : ComboBox10.Text = StringaTesto(1512)
@@ -400,7 +400,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox10.Text = StringaTesto(1657)
                 Case "G"c : ComboBox10.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(3)
+            Select Case aBitMap(3)
                 Case "X"c : ComboBox11.Text = "---"
                 Case "0"c : ComboBox11.Text = StringaTesto(1511)
                 Case "1"c : ComboBox11.Text = StringaTesto(1512)
@@ -415,7 +415,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox11.Text = StringaTesto(1657)
                 Case "G"c : ComboBox11.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(4)
+            Select Case aBitMap(4)
                 Case "X"c : ComboBox12.Text = "---"
                 Case "0"c : ComboBox12.Text = StringaTesto(1511)
                 Case "1"c : ComboBox12.Text = StringaTesto(1512)
@@ -430,7 +430,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox12.Text = StringaTesto(1657)
                 Case "G"c : ComboBox12.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(5)
+            Select Case aBitMap(5)
                 Case "X"c : ComboBox13.Text = "---"
                 Case "0"c : ComboBox13.Text = StringaTesto(1511)
                 Case "1"c : ComboBox13.Text = StringaTesto(1512)
@@ -445,7 +445,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox13.Text = StringaTesto(1657)
                 Case "G"c : ComboBox13.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(6)
+            Select Case aBitMap(6)
                 Case "X"c : ComboBox14.Text = "---"
                 Case "0"c : ComboBox14.Text = StringaTesto(1511)
                 Case "1"c : ComboBox14.Text = StringaTesto(1512)
@@ -460,7 +460,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox14.Text = StringaTesto(1657)
                 Case "G"c : ComboBox14.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(7)
+            Select Case aBitMap(7)
                 Case "X"c : ComboBox15.Text = "---"
                 Case "0"c : ComboBox15.Text = StringaTesto(1511)
                 Case "1"c : ComboBox15.Text = StringaTesto(1512)
@@ -475,7 +475,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox15.Text = StringaTesto(1657)
                 Case "G"c : ComboBox15.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(8)
+            Select Case aBitMap(8)
                 Case "X"c : ComboBox16.Text = "---"
                 Case "0"c : ComboBox16.Text = StringaTesto(1511)
                 Case "1"c : ComboBox16.Text = StringaTesto(1512)
@@ -490,7 +490,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox16.Text = StringaTesto(1657)
                 Case "G"c : ComboBox16.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(9)
+            Select Case aBitMap(9)
                 Case "X"c : ComboBox17.Text = "---"
                 Case "0"c : ComboBox17.Text = StringaTesto(1511)
                 Case "1"c : ComboBox17.Text = StringaTesto(1512)
@@ -505,7 +505,7 @@ Partial Public Class FormSetup
                 Case "S"c : ComboBox17.Text = StringaTesto(1657)
                 Case "G"c : ComboBox17.Text = StringaTesto(1658)
             End Select
-            Select Case v_169(10)
+            Select Case aBitMap(10)
                 Case "X"c : ComboBox18.Text = "---"
                 Case "0"c : ComboBox18.Text = StringaTesto(1511)
                 Case "1"c : ComboBox18.Text = StringaTesto(1512)
@@ -521,9 +521,9 @@ Partial Public Class FormSetup
                 Case "G"c : ComboBox18.Text = StringaTesto(1658)
             End Select
         Else
-            v_169 = AppS.ToCharArray
+            aBitMap = bitMap_RS485.ToCharArray
 
-            Select Case v_169(0)
+            Select Case aBitMap(0)
                 Case "X"c : ComboBox8.Text = "---"
                 Case "0"c : ComboBox8.Text = StringaTesto(1511)
                 Case "1"c : ComboBox8.Text = StringaTesto(1512)
@@ -536,7 +536,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox8.Text = StringaTesto(1519)
                 Case "E"c : ComboBox8.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(1)
+            Select Case aBitMap(1)
                 Case "X"c : ComboBox9.Text = "---"
                 Case "0"c : ComboBox9.Text = StringaTesto(1511)
                 Case "1"c : ComboBox9.Text = StringaTesto(1512)
@@ -549,7 +549,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox9.Text = StringaTesto(1519)
                 Case "E"c : ComboBox9.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(2)
+            Select Case aBitMap(2)
                 Case "X"c : ComboBox10.Text = "---"
                 Case "0"c : ComboBox10.Text = StringaTesto(1511)
                 Case "1"c : ComboBox10.Text = StringaTesto(1512)
@@ -562,7 +562,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox10.Text = StringaTesto(1519)
                 Case "E"c : ComboBox10.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(3)
+            Select Case aBitMap(3)
                 Case "X"c : ComboBox11.Text = "---"
                 Case "0"c : ComboBox11.Text = StringaTesto(1511)
                 Case "1"c : ComboBox11.Text = StringaTesto(1512)
@@ -575,7 +575,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox11.Text = StringaTesto(1519)
                 Case "E"c : ComboBox11.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(4)
+            Select Case aBitMap(4)
                 Case "X"c : ComboBox12.Text = "---"
                 Case "0"c : ComboBox12.Text = StringaTesto(1511)
                 Case "1"c : ComboBox12.Text = StringaTesto(1512)
@@ -588,7 +588,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox12.Text = StringaTesto(1519)
                 Case "E"c : ComboBox12.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(5)
+            Select Case aBitMap(5)
                 Case "X"c : ComboBox13.Text = "---"
                 Case "0"c : ComboBox13.Text = StringaTesto(1511)
                 Case "1"c : ComboBox13.Text = StringaTesto(1512)
@@ -601,7 +601,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox13.Text = StringaTesto(1519)
                 Case "E"c : ComboBox13.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(6)
+            Select Case aBitMap(6)
                 Case "X"c : ComboBox14.Text = "---"
                 Case "0"c : ComboBox14.Text = StringaTesto(1511)
                 Case "1"c : ComboBox14.Text = StringaTesto(1512)
@@ -614,7 +614,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox14.Text = StringaTesto(1519)
                 Case "E"c : ComboBox14.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(7)
+            Select Case aBitMap(7)
                 Case "X"c : ComboBox15.Text = "---"
                 Case "0"c : ComboBox15.Text = StringaTesto(1511)
                 Case "1"c : ComboBox15.Text = StringaTesto(1512)
@@ -627,7 +627,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox15.Text = StringaTesto(1519)
                 Case "E"c : ComboBox15.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(8)
+            Select Case aBitMap(8)
                 Case "X"c : ComboBox16.Text = "---"
                 Case "0"c : ComboBox16.Text = StringaTesto(1511)
                 Case "1"c : ComboBox16.Text = StringaTesto(1512)
@@ -640,7 +640,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox16.Text = StringaTesto(1519)
                 Case "E"c : ComboBox16.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(9)
+            Select Case aBitMap(9)
                 Case "X"c : ComboBox17.Text = "---"
                 Case "0"c : ComboBox17.Text = StringaTesto(1511)
                 Case "1"c : ComboBox17.Text = StringaTesto(1512)
@@ -653,7 +653,7 @@ Partial Public Class FormSetup
                 Case "C"c : ComboBox17.Text = StringaTesto(1519)
                 Case "E"c : ComboBox17.Text = StringaTesto(1520)
             End Select
-            Select Case v_169(10)
+            Select Case aBitMap(10)
                 Case "X"c : ComboBox18.Text = "---"
                 Case "0"c : ComboBox18.Text = StringaTesto(1511)
                 Case "1"c : ComboBox18.Text = StringaTesto(1512)
