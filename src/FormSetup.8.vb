@@ -1106,7 +1106,7 @@ Partial Public Class FormSetup
         ComboBox25.Text = Variabili.attesa_MODBUS(Index)
         '--------------------------------------------------------------------------
         'INDIRIZZO MODBUS
-        ComboBox26.Text = CStr(campi(23)).Trim
+        ComboBox26.Text = campi(23).Trim
         '--------------------------------------------------------------------------
         'BAUD NMEA
         If Variabili.InfoStrumento.InstrModel.StartsWith("HD51") Then
@@ -1151,7 +1151,7 @@ Partial Public Class FormSetup
         Try
             ' A non-numeric field or an index outside the list throws, and the exception is
             ' ignored, so ComboBox28 keeps its previous selection.
-            ComboBox28.SelectedIndex = CInt(CStr(campi(26)).Trim)
+            ComboBox28.SelectedIndex = CInt(campi(26).Trim)
         Catch ex As Exception
 
         End Try
