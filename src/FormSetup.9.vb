@@ -122,7 +122,7 @@ Partial Public Class FormSetup
     ''' speed in m/s.
     ''' </summary>
     Public Sub SetSogliaVento()
-        Dim din As Integer = 0
+        Dim decN As Integer = 0
         Dim incN As Decimal = 0D
         Dim minN As Decimal = 0D
         Dim maxN As Decimal = 0D
@@ -151,31 +151,31 @@ Partial Public Class FormSetup
         ' converts the m/s value into that unit. For example, 5 m/s * 3.6 = 18 km/h.
         Select Case u_ind_old
             Case "m/s"
-                din = 2
+                decN = 2
                 incN = 0.01
                 minN = 0D
                 maxN = 10D
                 valore = valore
             Case "cm/s"
-                din = 0
+                decN = 0
                 incN = 1
                 minN = 0D
                 maxN = 1000
                 valore = valore * 100
             Case "km/h"
-                din = 3
+                decN = 3
                 incN = 0.001
                 minN = 0D
                 maxN = 36
                 valore = valore * 3.6
             Case "knots"
-                din = 3
+                decN = 3
                 incN = 0.001
                 minN = 0D
                 maxN = 19.438
                 valore = valore * 1.9438
             Case "mph"
-                din = 3
+                decN = 3
                 incN = 0.001
                 minN = 0D
                 maxN = 22.369
@@ -192,7 +192,7 @@ Partial Public Class FormSetup
             ' ValueChanged, which marks the threshold as edited unless fg_load is set.
             .Minimum = minN
             .Maximum = maxN
-            .DecimalPlaces = din
+            .DecimalPlaces = decN
             .Increment = incN
 
             ' A value outside Minimum..Maximum makes the setter throw, and the value is then
