@@ -24,9 +24,7 @@ Partial Public Class FormSetup
         ' Any exception while reading or parsing ends in a message box instead of reaching the
         ' caller.
         Try
-            Dim txt As String = OpenFileDialog1.SafeFileName
-            Dim txtd As String = OpenFileDialog1.FileName
-            Dim finf As New System.IO.FileInfo(txtd)
+            Dim finf As New System.IO.FileInfo(OpenFileDialog1.FileName)
             ' The extension test ignores case, as the dialog's filter does.
             If finf.Extension.ToLower = ".txt" Then
                 If Not ParserConf(OpenFileDialog1.FileName) Then
