@@ -124,14 +124,14 @@ Partial Public Class FormSetup
         Dim incN As Decimal = 0D
         Dim minN As Decimal = 0D
         Dim maxN As Decimal = 0D
-        Dim u_ind_old As String = umW_tmp
-        Dim u_ind_new As String = Label78.Text
+        Dim u_ind_new As String = umW_tmp
+        Dim u_ind_old As String = Label78.Text
 
         Dim valore As Decimal = NumericUpDown5.Value
 
         ' Label78 still shows the unit the threshold was entered in, so this first step turns the
         ' current value back into m/s. For example, 18 km/h / 3.6 = 5 m/s.
-        Select Case u_ind_new
+        Select Case u_ind_old
             Case "m/s"
                 valore = valore
             Case "cm/s"
@@ -147,7 +147,7 @@ Partial Public Class FormSetup
         ' umW_tmp holds the unit just picked. This step sets the spinner's precision and a range
         ' of 0 to the equivalent of 10 m/s (1000 cm/s, 36 km/h, 19.438 knots, 22.369 mph), then
         ' converts the m/s value into that unit. For example, 5 m/s * 3.6 = 18 km/h.
-        Select Case u_ind_old
+        Select Case u_ind_new
             Case "m/s"
                 decN = 2
                 incN = 0.01
