@@ -6,7 +6,7 @@ Partial Public Class FormSetup
 
     Public Function LoadValue(ByVal campiRx() As String) As Boolean
         Dim numDecimals As Integer
-        Dim value As Double
+        Dim increment As Double
         Dim min As Decimal
         Dim max As Decimal
         ' fg_load stays True while the controls are filled and is set back to False only at the
@@ -103,30 +103,30 @@ Partial Public Class FormSetup
         Select Case Variabili.umW
             Case "m/s"
                 numDecimals = 2
-                value = 0.01
+                increment = 0.01
                 min = 0
                 max = 1
                 k = k * 0.01
             Case "cm/s"
                 numDecimals = 0
-                value = 1
+                increment = 1
                 min = 0
                 max = 100
             Case "km/h"
                 numDecimals = 3
-                value = 0.001
+                increment = 0.001
                 min = 0
                 max = 3.6D
                 k = k * 0.036
             Case "knots"
                 numDecimals = 3
-                value = 0.001
+                increment = 0.001
                 min = 0
                 max = 1.9438D
                 k = k * 0.019438
             Case "mph"
                 numDecimals = 3
-                value = 0.001
+                increment = 0.001
                 min = 0
                 max = 2.2369D
                 k = k * 0.022369
@@ -138,7 +138,7 @@ Partial Public Class FormSetup
             .Minimum = min
             .Maximum = max
             .DecimalPlaces = numDecimals
-            .Increment = value
+            .Increment = increment
             Try
                 ' Minimum and Maximum are set before Value so the range check uses this unit's
                 ' limits. NumericUpDown throws for a value outside the range, and the catch then
