@@ -2,9 +2,6 @@ Imports ZedGraph
 
 Public Class FormMonitor
     Public NomeText As String
-    Dim nistr As Integer
-    Dim Addr_Str_Dec As String
-    Dim firstSampleDate As DateTime
     Const NUMERO_CAMPIONI = 900
     ''' <summary>
     ''' Holds at most 900 points. Once full, each Add drops the oldest point.
@@ -96,8 +93,6 @@ Public Class FormMonitor
                 ' Blocks the UI thread for 100 ms.
                 Console.Beep(1000, 100)
             End If
-            Dim currentYear As String = DateTime.Now.Year.ToString("D4")
-            currentYear = currentYear.Substring(2)
         End If
 
 
@@ -152,7 +147,6 @@ Public Class FormMonitor
 
             Dim val1 As String 'testo
             val1 = Variabili.varErrore(Variabili.indiceMonitor)
-            Dim newPointTag = Variabili.newDataMonitor & ";" & Variabili.varTestoMonitor(Variabili.indiceMonitor).ToString() & ";" & val1
             ' The counter advances without adding a point, so the chart leaves a gap at that x.
             ' This keeps the x values in step with the one-step axis shift below, which runs on
             ' every call.
@@ -200,7 +194,6 @@ Public Class FormMonitor
 
     Private Function zg1_PointValueEvent(sender As ZedGraphControl, pane As GraphPane, curve As CurveItem, iPt As Integer) As String Handles zg1.PointValueEvent
         Dim target As PointPair = curve(iPt)
-        Dim selectedIx As Integer = iPt
 
         Dim returnValue As String = String.Empty
 
