@@ -1102,8 +1102,6 @@ Public Class FormStartStopMonitor
         ToolStripStatusLabel4.Text = ""
         ToolStripStatusLabel6.Text = ""
 
-        Dim nRec As Integer = RecordMonitor.Length
-
     End Sub
     ''' <summary>
     ''' No is the default button, so pressing Enter keeps monitoring running.
