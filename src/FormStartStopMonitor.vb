@@ -1108,9 +1108,9 @@ Public Class FormStartStopMonitor
     ''' </summary>
     Private Function StopMonitor() As Boolean
 
-        Dim string_popup As DialogResult = MessageBox.Show(StringaTesto(901), "HD52.3D-S", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
+        Dim risposta As DialogResult = MessageBox.Show(StringaTesto(901), "HD52.3D-S", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
 
-        If string_popup = DialogResult.Yes Then
+        If risposta = DialogResult.Yes Then
             fineMonitor = True
             Me.ExitToolStripButton.Enabled = True
             Return True
