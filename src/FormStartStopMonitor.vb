@@ -1308,9 +1308,9 @@ Public Class FormStartStopMonitor
             If varErrore(i) = "" Then
                 ' Math.Round rounds half to even by default. For example, 2.25 to one decimal
                 ' gives 2.2.
-                Dim aList As Double = Math.Round(varMonitor(i), varDecimali(i))
-                Dim bList As Double = Math.Round(varMonitorMIN(i), varDecimali(i))
-                Dim cList As Double = Math.Round(varMonitorMAX(i), varDecimali(i))
+                Dim media As Double = Math.Round(varMonitor(i), varDecimali(i))
+                Dim minimo As Double = Math.Round(varMonitorMIN(i), varDecimali(i))
+                Dim massimo As Double = Math.Round(varMonitorMAX(i), varDecimali(i))
 
                 '###################################################################
                 ' 22/10/13
@@ -1323,49 +1323,49 @@ Public Class FormStartStopMonitor
                 ' varDecimali outside 0 to 10 leaves a, b and c empty.
                 Select Case varDecimali(i)
                     Case 0
-                        a = String.Format("{0,10:0}", aList)
-                        b = String.Format("{0,10:0}", bList)
-                        c = String.Format("{0,10:0}", cList)
+                        a = String.Format("{0,10:0}", media)
+                        b = String.Format("{0,10:0}", minimo)
+                        c = String.Format("{0,10:0}", massimo)
                     Case 1
-                        a = String.Format("{0,10:0.0}", aList)
-                        b = String.Format("{0,10:0.0}", bList)
-                        c = String.Format("{0,10:0.0}", cList)
+                        a = String.Format("{0,10:0.0}", media)
+                        b = String.Format("{0,10:0.0}", minimo)
+                        c = String.Format("{0,10:0.0}", massimo)
                     Case 2
-                        a = String.Format("{0,10:0.00}", aList)
-                        b = String.Format("{0,10:0.00}", bList)
-                        c = String.Format("{0,10:0.00}", cList)
+                        a = String.Format("{0,10:0.00}", media)
+                        b = String.Format("{0,10:0.00}", minimo)
+                        c = String.Format("{0,10:0.00}", massimo)
                     Case 3
-                        a = String.Format("{0,10:0.000}", aList)
-                        b = String.Format("{0,10:0.000}", bList)
-                        c = String.Format("{0,10:0.000}", cList)
+                        a = String.Format("{0,10:0.000}", media)
+                        b = String.Format("{0,10:0.000}", minimo)
+                        c = String.Format("{0,10:0.000}", massimo)
                     Case 4
-                        a = String.Format("{0,10:0.0000}", aList)
-                        b = String.Format("{0,10:0.0000}", bList)
-                        c = String.Format("{0,10:0.0000}", cList)
+                        a = String.Format("{0,10:0.0000}", media)
+                        b = String.Format("{0,10:0.0000}", minimo)
+                        c = String.Format("{0,10:0.0000}", massimo)
                     Case 5
-                        a = String.Format("{0,10:0.00000}", aList)
-                        b = String.Format("{0,10:0.00000}", bList)
-                        c = String.Format("{0,10:0.00000}", cList)
+                        a = String.Format("{0,10:0.00000}", media)
+                        b = String.Format("{0,10:0.00000}", minimo)
+                        c = String.Format("{0,10:0.00000}", massimo)
                     Case 6
-                        a = String.Format("{0,10:0.000000}", aList)
-                        b = String.Format("{0,10:0.000000}", bList)
-                        c = String.Format("{0,10:0.000000}", cList)
+                        a = String.Format("{0,10:0.000000}", media)
+                        b = String.Format("{0,10:0.000000}", minimo)
+                        c = String.Format("{0,10:0.000000}", massimo)
                     Case 7
-                        a = String.Format("{0,10:0.0000000}", aList)
-                        b = String.Format("{0,10:0.0000000}", bList)
-                        c = String.Format("{0,10:0.0000000}", cList)
+                        a = String.Format("{0,10:0.0000000}", media)
+                        b = String.Format("{0,10:0.0000000}", minimo)
+                        c = String.Format("{0,10:0.0000000}", massimo)
                     Case 8
-                        a = String.Format("{0,10:0.00000000}", aList)
-                        b = String.Format("{0,10:0.00000000}", bList)
-                        c = String.Format("{0,10:0.00000000}", cList)
+                        a = String.Format("{0,10:0.00000000}", media)
+                        b = String.Format("{0,10:0.00000000}", minimo)
+                        c = String.Format("{0,10:0.00000000}", massimo)
                     Case 9
-                        a = String.Format("{0,10:0.000000000}", aList)
-                        b = String.Format("{0,10:0.000000000}", bList)
-                        c = String.Format("{0,10:0.000000000}", cList)
+                        a = String.Format("{0,10:0.000000000}", media)
+                        b = String.Format("{0,10:0.000000000}", minimo)
+                        c = String.Format("{0,10:0.000000000}", massimo)
                     Case 10
-                        a = String.Format("{0,10:0.0000000000}", aList)
-                        b = String.Format("{0,10:0.0000000000}", bList)
-                        c = String.Format("{0,10:0.0000000000}", cList)
+                        a = String.Format("{0,10:0.0000000000}", media)
+                        b = String.Format("{0,10:0.0000000000}", minimo)
+                        c = String.Format("{0,10:0.0000000000}", massimo)
 
 
                 End Select
