@@ -1303,7 +1303,7 @@ Public Class FormStartStopMonitor
         dataNewRecord = formattaStringToDataOra(newDataMonitor)
         dataDiffRecord = dataNewRecord - dataLastRecord
         Dim recordLetturaStringa(26) As String
-        Dim numero As String
+        Dim rigaDati As String
         For i As Integer = 0 To 8
             If varErrore(i) = "" Then
                 ' Math.Round rounds half to even by default. For example, 2.25 to one decimal
@@ -1390,7 +1390,7 @@ Public Class FormStartStopMonitor
         Next
         ' "00" fills the Err Code column and newDataMonitor fills the Date column of the header's
         ' second line.
-        numero = "00" & "," & newDataMonitor & ","
+        rigaDati = "00" & "," & newDataMonitor & ","
 
         Dim modeloStrumento As Integer = Variabili.InfoStrumento.InstrCode
 
@@ -1400,67 +1400,67 @@ Public Class FormStartStopMonitor
         Select Case modeloStrumento
 
             Case 0, 1
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, False, False, False, False, False, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, False, False, False, False, False, False, False)
 
             Case 2, 3
 
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, False, False, False, True, False, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, False, False, False, True, False, False, False)
 
             Case 4, 5
 
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, False, False, True, False, False, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, False, False, True, False, False, False, False)
 
             Case 6, 7
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, False, False, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, False, False, True, False, False)
 
 
                 'CON PATM
             Case 8, 9
 
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, False, False, True, True, False, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, False, False, True, True, False, False, False)
 
             Case 10, 11
 
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, False, True, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, False, True, True, False, False)
 
 
                 'CON PATM
             Case 12, 13
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, True, False, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, True, False, True, False, False)
 
             Case 14, 15
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, True, True, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, True, True, True, False, False)
 
 
             Case 16, 17
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, False, False, False, False, False, True, True)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, False, False, False, False, False, True, True)
 
             Case 18, 19
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, False, False, True, False, False, True, True)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, False, False, True, False, False, True, True)
 
             Case 20, 21
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, False, False, True, True, True)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, False, False, True, True, True)
 
             Case 22, 23
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, True, False, True, True, True)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, True, False, True, True, True)
 
             Case 24
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, False, True, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, False, True, True, False, False)
 
             Case 25
-                numero = numero & salvaRecord(recordLetturaStringa, True, True, True, True, True, True, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, True, True, True, True, True, True, True, False, False)
 
             Case 26
-                numero = numero & salvaRecord(recordLetturaStringa, False, False, True, True, False, False, True, True, True)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, False, False, True, True, False, False, True, True, True)
 
             Case 27
-                numero = numero & salvaRecord(recordLetturaStringa, False, False, True, True, True, False, True, True, True)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, False, False, True, True, True, False, True, True, True)
 
             Case 28
-                numero = numero & salvaRecord(recordLetturaStringa, False, False, True, True, False, False, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, False, False, True, True, False, False, True, False, False)
 
             Case 29
-                numero = numero & salvaRecord(recordLetturaStringa, False, False, True, True, True, False, True, False, False)
+                rigaDati = rigaDati & salvaRecord(recordLetturaStringa, False, False, True, True, True, False, True, False, False)
 
         End Select
 
@@ -1485,7 +1485,7 @@ Public Class FormStartStopMonitor
 
             ' Data lines are written as ASCII, so any non-ASCII character in an error text would
             ' become '?'. The header is written as UTF-8 because unit labels such as °C need it.
-            File.AppendAllText(pathFile, numero & Environment.NewLine, Encoding.ASCII)
+            File.AppendAllText(pathFile, rigaDati & Environment.NewLine, Encoding.ASCII)
 
             dataLastRecord = formattaStringToDataOra(newDataMonitor)
 
