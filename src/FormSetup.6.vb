@@ -30,78 +30,78 @@ Partial Public Class FormSetup
         End If
 
         Dim retval As Boolean
-        Dim Colpito As Integer
+        Dim valore As Integer
         Dim car As Byte
 
         ' 00 Probe power ON/OFF
-        retval = Integer.TryParse(campi(0), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(0), NumberStyles.Integer, Nothing, valore)
         ' TryParse with NumberStyles.Integer accepts surrounding spaces and a leading sign under
         ' the current culture, so " 1" or "+1" pass. A failed parse ends the whole check with
         ' False.
         If retval = False Then Return False
-        If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
+        If Not (valore = 0 OrElse valore = 1) Then Return False
         '-----------------------------------------------------
         ' 1 Power manager time
-        retval = Integer.TryParse(campi(1), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(1), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 0 Or Colpito > 1000 Then Return False
+        If valore < 0 Or valore > 1000 Then Return False
         '-----------------------------------------------------
         If Variabili.InfoStrumento.InstrModel.StartsWith("HD51") Then
             '2 Power manager time interval
-            retval = Integer.TryParse(campi(2), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(2), NumberStyles.Integer, Nothing, valore)
             If retval = False Then Return False
             ' HD51 allows 1 to 600 here, while the older rule set allows only 1 to 9 for this
             ' field.
-            If Colpito < 1 Or Colpito > 600 Then Return False
+            If valore < 1 Or valore > 600 Then Return False
         Else
             '2 Virtual odometer (only on HD52-3D)
-            retval = Integer.TryParse(campi(2), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(2), NumberStyles.Integer, Nothing, valore)
             ' Only the parse is checked here, so any integer value is accepted.
             If retval = False Then Return False
         End If
         '-----------------------------------------------------
         ' 3 Alarm raising enable on power off
-        retval = Integer.TryParse(campi(3), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(3), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
+        If Not (valore = 0 OrElse valore = 1) Then Return False
         '-----------------------------------------------------
         ' 4 Sample calculation time
-        retval = Integer.TryParse(campi(4), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(4), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 5 Then Return False '[1..5] 0,25 .. 2,0
+        If valore < 1 Or valore > 5 Then Return False '[1..5] 0,25 .. 2,0
         '-----------------------------------------------------
         ' 5 1 = MG-Y 2 = 1/4 MG-G
-        retval = Integer.TryParse(campi(5), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(5), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 2 Then Return False
+        If valore < 1 Or valore > 2 Then Return False
         '-----------------------------------------------------
         ' 6 Measure unit for methane
-        retval = Integer.TryParse(campi(6), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(6), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 6 Then Return False
+        If valore < 1 Or valore > 6 Then Return False
         '-----------------------------------------------------
         ' 7 Measure unit for hydrogen
-        retval = Integer.TryParse(campi(7), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(7), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
         ' 3 is not an accepted hydrogen unit, while the carbon dioxide field below accepts 3 but
         ' not 6.
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 4, 5, 6
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         ' 8 Measure unit for Oxygen 
-        retval = Integer.TryParse(campi(8), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(8), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 4, 5, 6
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         ' 9 Measure unit for Carbon Dioxide
-        retval = Integer.TryParse(campi(9), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(9), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 3, 4, 5
             Case Else : Return False
         End Select
@@ -119,9 +119,9 @@ Partial Public Class FormSetup
         If car > 90 AndAlso car < 97 Then Return False
         '-----------------------------------------------------
         '11 Bit configuration
-        retval = Integer.TryParse(campi(11), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(11), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 3, 4, 5, 6, 7
             Case Else : Return False
         End Select
@@ -151,66 +151,66 @@ Partial Public Class FormSetup
         Next
         '-----------------------------------------------------
         '13 Alarm 5 maximum duration 1 to 3600
-        retval = Integer.TryParse(campi(13), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(13), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 3600 Then Return False
+        If valore < 1 Or valore > 3600 Then Return False
         '-----------------------------------------------------
         '14 Detection Logic (concentration)
-        retval = Integer.TryParse(campi(14), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(14), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 7 Then Return False
+        If valore < 1 Or valore > 7 Then Return False
         '-----------------------------------------------------
         '15 Programmed position: 2= open (NC Logic) (outdated)
         '                        1= stop
         '                        0= close (NO Logic)
-        retval = Integer.TryParse(campi(15), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(15), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 0 Or Colpito > 2 Then Return False
+        If valore < 0 Or valore > 2 Then Return False
         '-----------------------------------------------------
         '16 Number of pulses to command the closing
-        retval = Integer.TryParse(campi(16), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(16), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 0 Or Colpito > 5 Then Return False
+        If valore < 0 Or valore > 5 Then Return False
         '-----------------------------------------------------
         '17 Radio modem address low byte
-        retval = Integer.TryParse(campi(17), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(17), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
         ' Zero is excluded, so the accepted range is 1 to 255 rather than a full byte.
-        If Colpito < 1 Or Colpito > 255 Then Return False
+        If valore < 1 Or valore > 255 Then Return False
         '-----------------------------------------------------
         '18 Number of the specific master
-        retval = Integer.TryParse(campi(18), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(18), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 247 Then Return False
+        If valore < 1 Or valore > 247 Then Return False
         '-----------------------------------------------------
         '19 Type of network used
-        retval = Integer.TryParse(campi(19), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(19), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 3, 4, 5, 6, 7
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '20 Function of the output alarm 3,4
-        retval = Integer.TryParse(campi(20), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(20), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '21 Horn intermittence (outdated)
-        retval = Integer.TryParse(campi(21), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(21), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 3, 4, 5
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '22 Display backlight power ON/ND
-        retval = Integer.TryParse(campi(22), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(22), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
+        If Not (valore = 0 OrElse valore = 1) Then Return False
         '-----------------------------------------------------
         ' 23 Type of detector-   A = H2,  B = %vol
         If campi(23) = "" Then Return False
@@ -223,17 +223,17 @@ Partial Public Class FormSetup
         If Variabili.InfoStrumento.InstrModel.StartsWith("HD51") Then
 
             ' 14 Detection Logic (concentration)
-            retval = Integer.TryParse(campi(14), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(14), NumberStyles.Integer, Nothing, valore)
             If retval = False Then Return False
-            If Colpito < 1 Or Colpito > 7 Then Return False
+            If valore < 1 Or valore > 7 Then Return False
 
         Else
             ' 24 Methane gas unit
-            retval = Integer.TryParse(campi(24), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(24), NumberStyles.Integer, Nothing, valore)
             ' The methane unit here allows only 3 to 6, a narrower set than the 1 to 6 of field 6.
             If retval = False Then Return False
 
-            Select Case Colpito
+            Select Case valore
                 Case 3, 4, 5, 6
                 Case Else : Return False
             End Select
@@ -241,17 +241,17 @@ Partial Public Class FormSetup
         End If
         '-----------------------------------------------------
         '25 Type of oxygen correction
-        retval = Integer.TryParse(campi(25), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(25), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '26 Language
-        retval = Integer.TryParse(campi(26), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(26), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             ' Current firmware accepts languages 0 to 17, while the older rule set stops at 11.
             Case 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17
             Case Else : Return False
@@ -272,10 +272,10 @@ Partial Public Class FormSetup
 
                 '28 Start pump timeout
                 campi(28) = campi(28).Trim
-                retval = Integer.TryParse(campi(28), NumberStyles.Integer, Nothing, Colpito)
+                retval = Integer.TryParse(campi(28), NumberStyles.Integer, Nothing, valore)
                 If retval = False Then Return False
                 ' The start pump timeout must be between 50 and 1599.
-                If Colpito < 50 Or Colpito > 1599 Then Return False
+                If valore < 50 Or valore > 1599 Then Return False
 
                 '29 Enable or Disable the start pump procedure
                 campi(29) = campi(29).Trim
@@ -304,31 +304,31 @@ Partial Public Class FormSetup
 
             '31 Tipo di contenitore per casnifras
             campi(29) = campi(29).Trim
-            retval = Integer.TryParse(campi(29), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(29), NumberStyles.Integer, Nothing, valore)
             If retval = False Then Return False
-            If Colpito < 1 Or Colpito > 100 Then Return False
+            If valore < 1 Or valore > 100 Then Return False
 
             '32 Fondo scala gas
             campi(30) = campi(30).Trim
-            retval = Integer.TryParse(campi(30), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(30), NumberStyles.Integer, Nothing, valore)
             If retval = False Then Return False
-            If Colpito < 1 Or Colpito > 600 Then Return False
+            If valore < 1 Or valore > 600 Then Return False
 
             '33 Tipo CH4
             campi(31) = campi(31).Trim
-            retval = Integer.TryParse(campi(31), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(31), NumberStyles.Integer, Nothing, valore)
             If retval = False Then Return False
-            Select Case Colpito
+            Select Case valore
                 Case 0, 1, 2 'MOL, C-MOL, EX
                 Case Else : Return False
             End Select
 
             '34 Intermittenza per CH4
-            retval = Integer.TryParse(campi(32), NumberStyles.Integer, Nothing, Colpito)
+            retval = Integer.TryParse(campi(32), NumberStyles.Integer, Nothing, valore)
             ' This field is not trimmed first. TryParse still accepts surrounding spaces, but the
             ' caller's array keeps them.
             If retval = False Then Return False
-            Select Case Colpito 'continua, lenta, media, rapida, molto rapida
+            Select Case valore 'continua, lenta, media, rapida, molto rapida
                 Case 0, 1, 2, 3, 4, 5
                 Case Else : Return False
             End Select
@@ -345,65 +345,65 @@ Partial Public Class FormSetup
         ' for every model. Any other count returns False before any index is read.
         If campi.Length <> 27 Then Return False
         Dim retval As Boolean
-        Dim Colpito As Integer
+        Dim valore As Integer
         Dim car As Byte
 
         ' 00 Probe power ON/OFF
-        retval = Integer.TryParse(campi(0), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(0), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
+        If Not (valore = 0 OrElse valore = 1) Then Return False
         '-----------------------------------------------------
         ' 1 Power manager time
-        retval = Integer.TryParse(campi(1), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(1), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 0 Or Colpito > 1000 Then Return False
+        If valore < 0 Or valore > 1000 Then Return False
         '-----------------------------------------------------
         ' 2 Power manager time interval
-        retval = Integer.TryParse(campi(2), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(2), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
         ' Allows 1 to 9 here, against 1 to 600 in the current HD51 rules.
-        If Colpito < 1 Or Colpito > 9 Then Return False
+        If valore < 1 Or valore > 9 Then Return False
         '-----------------------------------------------------
         ' 3 Alarm raising enable on power off
-        retval = Integer.TryParse(campi(3), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(3), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
+        If Not (valore = 0 OrElse valore = 1) Then Return False
         '-----------------------------------------------------
         ' 4 Sample calculation time
-        retval = Integer.TryParse(campi(4), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(4), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 5 Then Return False '[1..5] 0,25 .. 2,0
+        If valore < 1 Or valore > 5 Then Return False '[1..5] 0,25 .. 2,0
         '-----------------------------------------------------
         ' 5 1 = MG-Y 2 = 1/4 MG-G
-        retval = Integer.TryParse(campi(5), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(5), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 2 Then Return False
+        If valore < 1 Or valore > 2 Then Return False
         '-----------------------------------------------------
         ' 6 Measure unit for methane
-        retval = Integer.TryParse(campi(6), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(6), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 6 Then Return False
+        If valore < 1 Or valore > 6 Then Return False
         '-----------------------------------------------------
         ' 7 Measure unit for hydrogen
-        retval = Integer.TryParse(campi(7), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(7), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 4, 5, 6
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         ' 8 Measure unit for Oxygen 
-        retval = Integer.TryParse(campi(8), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(8), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 4, 5, 6
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         ' 9 Measure unit for Carbon Dioxide
-        retval = Integer.TryParse(campi(9), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(9), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 3, 4, 5
             Case Else : Return False
         End Select
@@ -418,9 +418,9 @@ Partial Public Class FormSetup
         If car > 90 AndAlso car < 97 Then Return False
         '-----------------------------------------------------
         '11 Bit configuration
-        retval = Integer.TryParse(campi(11), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(11), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 3, 4, 5, 6, 7
             Case Else : Return False
         End Select
@@ -447,65 +447,65 @@ Partial Public Class FormSetup
         Next
         '-----------------------------------------------------
         '13 Alarm 5 maximum duration 1 to 3600
-        retval = Integer.TryParse(campi(13), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(13), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 3600 Then Return False
+        If valore < 1 Or valore > 3600 Then Return False
         '-----------------------------------------------------
         '14 Detection Logic (concentration)
-        retval = Integer.TryParse(campi(14), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(14), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 7 Then Return False
+        If valore < 1 Or valore > 7 Then Return False
         '-----------------------------------------------------
         '15 Programmed position: 2= open (NC Logic) (outdated)
         '                        1= stop
         '                        0= close (NO Logic)
-        retval = Integer.TryParse(campi(15), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(15), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 0 Or Colpito > 2 Then Return False
+        If valore < 0 Or valore > 2 Then Return False
         '-----------------------------------------------------
         '16 Number of pulses to command the closing
-        retval = Integer.TryParse(campi(16), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(16), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 0 Or Colpito > 5 Then Return False
+        If valore < 0 Or valore > 5 Then Return False
         '-----------------------------------------------------
         '17 Radio modem address low byte
-        retval = Integer.TryParse(campi(17), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(17), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 255 Then Return False
+        If valore < 1 Or valore > 255 Then Return False
         '-----------------------------------------------------
         '18 Number of the specific master
-        retval = Integer.TryParse(campi(18), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(18), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Colpito < 1 Or Colpito > 247 Then Return False
+        If valore < 1 Or valore > 247 Then Return False
         '-----------------------------------------------------
         '19 Type of network used
-        retval = Integer.TryParse(campi(19), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(19), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 3, 4, 5, 6, 7
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '20 Function of the output alarm 3,4
-        retval = Integer.TryParse(campi(20), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(20), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '21 Horn intermittence (outdated)
-        retval = Integer.TryParse(campi(21), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(21), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2, 3, 4, 5
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '22 Display backlight power ON/ND
-        retval = Integer.TryParse(campi(22), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(22), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        If Not (Colpito = 0 OrElse Colpito = 1) Then Return False
+        If Not (valore = 0 OrElse valore = 1) Then Return False
         '-----------------------------------------------------
         ' 23 Type of detector-   A = H2,  B = %vol
         If campi(23) = "" Then Return False
@@ -516,9 +516,9 @@ Partial Public Class FormSetup
         If car > 90 AndAlso car < 97 Then Return False
         '-----------------------------------------------------
         '24 Methane gas unit
-        retval = Integer.TryParse(campi(24), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(24), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             ' Unlike the current rules, this check applies to every model, not only to models
             ' other than HD51.
             Case 3, 4, 5, 6
@@ -526,17 +526,17 @@ Partial Public Class FormSetup
         End Select
         '-----------------------------------------------------
         '25 Type of oxygen correction
-        retval = Integer.TryParse(campi(25), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(25), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             Case 0, 1, 2
             Case Else : Return False
         End Select
         '-----------------------------------------------------
         '26 Language
-        retval = Integer.TryParse(campi(26), NumberStyles.Integer, Nothing, Colpito)
+        retval = Integer.TryParse(campi(26), NumberStyles.Integer, Nothing, valore)
         If retval = False Then Return False
-        Select Case Colpito
+        Select Case valore
             ' The older firmware accepts languages 0 to 11 only.
             Case 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11
             Case Else : Return False
