@@ -71,10 +71,10 @@ Partial Public Class FormSetup
         Me.Dispose()
     End Sub
     ''' <summary>
-    ''' Hides every indicator picture and changes only Visible, not any color. A new indicator
-    ''' picture must be added here to be cleared with the rest.
+    ''' Hides every indicator picture. A new indicator picture must be added here to be cleared
+    ''' with the rest.
     ''' </summary>
-    Public Sub Reset_BackColor()
+    Public Sub Reset_Indicators()
         PictureBox21.Visible = False
         PictureBox25.Visible = False
         PictureBox22.Visible = False

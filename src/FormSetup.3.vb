@@ -145,7 +145,7 @@ Partial Public Class FormSetup
         '-----語設定
 
         Button_Apply.Text = StringaTesto(1154)
-        ' Apply starts disabled and is disabled again after Reset_BackColor. No change is pending
+        ' Apply starts disabled and is disabled again after Reset_Indicators. No change is pending
         ' when the window opens.
         Button_Apply.Enabled = False
         Button_Exit.Text = StringaTesto(1157)
@@ -685,12 +685,12 @@ Partial Public Class FormSetup
         Seleziona(3)
         '-----------------------
 
-        Reset_BackColor()
+        Reset_Indicators()
         Button_Apply.Enabled = False
         Button_Exit.Enabled = True
         Button_Reload.Enabled = False
 
-        ' These snapshots are taken after Seleziona(3) and Reset_BackColor, so they hold whatever
+        ' These snapshots are taken after Seleziona(3) and Reset_Indicators, so they hold whatever
         ' the unit combo boxes show at that point.
         umW_tmp = ComboBox2.Text
         umT_tmp = ComboBox3.Text

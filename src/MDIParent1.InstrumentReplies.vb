@@ -200,7 +200,7 @@ Partial Public Class MDIParent1
                         ' After loading, Apply stays off and Reload on until the user edits a
                         ' value.
                         .Button_Reload.Enabled = True
-                        .Reset_BackColor()
+                        .Reset_Indicators()
 
                         .Cursor = Windows.Forms.Cursors.Default
                     End With
