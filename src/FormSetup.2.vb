@@ -44,7 +44,7 @@ Partial Public Class FormSetup
     ''' <summary>
     ''' Runs on every close request; when fg_modifyvalue is False the window closes with no prompt.
     ''' </summary>
-    Private Sub OptionGSM_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormSetup_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If fg_modifyvalue = True Then
             ' Button3 is Cancel, so pressing Enter or Esc keeps the window open rather than
             ' sending or discarding.

@@ -551,7 +551,7 @@ Partial Public Class FormSetup
     ''' direction is taken from the first character of the Delta text, which is "-" only for
     ''' downward turns.
     ''' </summary>
-    Private Sub OptionGSM_MouseWheel(sender As Object, e As MouseEventArgs) Handles Me.MouseWheel
+    Private Sub FormSetup_MouseWheel(sender As Object, e As MouseEventArgs) Handles Me.MouseWheel
         If e.Delta.ToString.Substring(0, 1) = "-" Then 'Verso in basso
             ' Scrolling down moves only if the new value stays within Minimum..Maximum. Otherwise
             ' the panel does not move at all, not even part way to the end.
