@@ -149,7 +149,7 @@ Public Class FormDownload
 
 #End Region
 
-    Private Sub mainForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormDownload_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         'AutoStart
         fg_busy = True
